@@ -235,4 +235,7 @@ Public Class BackUpDialog
     End Function
 
 
+    Function ImportTiles()
+    End Function
+
 End Class

@@ -200,8 +200,6 @@ Partial Public Class MainForm
         ' string.
         Return Microsoft.VisualBasic.Left(sRet, lRet)
     End Function
-    Private Declare Auto Function LoadString Lib "user32.dll" (ByVal hInstance As IntPtr,
-            ByVal uID As Int32, ByVal lpBuffer As String, ByVal nBufferMax As Int32) As Int32
     Public Function CreateWinAppIcon(ByVal NomeApp As String, ByVal ImageLocation As String, ByVal Size As Integer) As String
         If System.IO.Directory.Exists(ValleDorPath + "\Icons") = False Then
             System.IO.Directory.CreateDirectory(ValleDorPath + "\Icons")

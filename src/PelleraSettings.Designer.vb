@@ -1,0 +1,6 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class PelleraSettings
+    Inherits System.Windows.Forms.Form
+    Private Sub InitializeComponent()
+    End Sub
+End Class

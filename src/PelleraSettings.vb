@@ -1,0 +1,2 @@
+Public Class PelleraSettings
+End Class
