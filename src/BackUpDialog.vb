@@ -236,6 +236,66 @@ Public Class BackUpDialog
 
 
     Function ImportTiles()
+        ' The import folder is recovered from label7's text, as in ExportTiles. For example
+        ' "Import tiles from: D:\Backup\ValleDor exported tiles" gives "D:\Backup\ValleDor exported
+        ' tiles", without the trailing backslash, so paths are joined with Path.Combine.
+        Dim FolderPath As String = label7.Text.Replace("Import tiles from: ", "")
+        Dim XmlFiles() As String = Directory.GetFiles(FolderPath, "*.xml")
+        Try
+            progressBar1.Maximum = XmlFiles.Length
+        Catch
+        End Try
+        ' The value between "<Tag>" and "</Tag>"; a missing tag throws, and the Catch skips the file.
+        Dim Valore = Function(Tag As String) Split(Split(Contenitore.Text, "<" & Tag & ">")(1), "</" & Tag & ">")(0)
+        For Each XmlFile As String In XmlFiles
+            Try
+                ' ExportTiles writes the XML as UTF-16.
+                Dim reader As New System.IO.StreamReader(XmlFile, System.Text.Encoding.Unicode)
+                Contenitore.Text = reader.ReadToEnd
+                reader.Close()
+                MainForm.textBox2.Text = Valore("Tile Name")
+                ' The XML keeps "Show Tile Name", while checkBox1 hides it.
+                MainForm.checkBox1.Checked = Not (Valore("Show Tile Name") = "True")
+                MainForm.textBox3.Text = Valore("Program Path")
+                MainForm.textBox6.Text = Valore("Program Arguments")
+                MainForm.textBox4.Text = Path.Combine(FolderPath, "Tile Images", Valore("Tile Square Image"))
+                ' The small image is optional: without its file the tile is made without it.
+                If File.Exists(Path.Combine(FolderPath, "Tile Images", Valore("Tile Small Image"))) Then
+                    MainForm.textBox5.Text = Path.Combine(FolderPath, "Tile Images", Valore("Tile Small Image"))
+                Else
+                    MainForm.textBox5.Text = ""
+                End If
+                MainForm.label9.Text = Valore("Tile Color")
+                MainForm.label14.Text = Valore("Tile Text Color")
+                MainForm.checkBox2.Checked = (Valore("Run as administrator") = "True")
+                MainForm.checkBox3.Checked = (Valore("Single Instance") = "True")
+                MainForm.checkBox4.Checked = (Valore("Back to Start") = "True")
+                MainForm.checkBox5.Checked = (Valore("Hide program") = "True")
+                ' Each tile goes where it was exported from; Button1Click skips all-users tiles
+                ' without administrator rights.
+                If Valore("All Users") = "Yes" Then
+                    MainForm.UserTileFolder = "allusers"
+                Else
+                    MainForm.UserTileFolder = "currentuser"
+                End If
+                ' Button1Click sets BackupFunc to "continua" once the tile is written or skipped.
+                MainForm.BackupFunc = "Import"
+                MainForm.Button1Click(Nothing, Nothing)
+                Application.DoEvents()
+                progressBar1.Value += 1
+            Catch
+                Application.DoEvents()
+                progressBar1.Value += 1
+            End Try
+        Next
+        ' The tile folder goes back to the saved setting, as MainFormLoad reads it.
+        MainForm.UserTileFolder = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\ValleDor", "UserTileFolder", "currentuser")
+        If MainForm.UserTileFolder = "" Then
+            MainForm.UserTileFolder = "currentuser"
+        End If
+        MainForm.ManageTileList()
+        button1.Text = "Done"
+        button1.Enabled = True
     End Function
 
 End Class
