@@ -26,6 +26,18 @@ Public Module TestSupport
             If Directory.Exists(Cartella & "/Microsoft") Then Directory.Delete(Cartella & "/Microsoft", True)
         Next
         Risposte.Clear()
+        ' The toast plays WINDIR\Media\Windows Notify System Generic.wav; Mono loads it on a thread of
+        ' its own, where a missing file would end the test run, so the tests give it a silent one.
+        If Environment.GetEnvironmentVariable("WINDIR") Is Nothing Then
+            Dim Windows = Path.Combine(Path.GetTempPath, "ValleDorWindows")
+            Directory.CreateDirectory(Windows & "/Media")
+            Using w As New BinaryWriter(File.Create(Windows & "/Media/Windows Notify System Generic.wav"))
+                w.Write(Text.Encoding.ASCII.GetBytes("RIFF")) : w.Write(36 + 800) : w.Write(Text.Encoding.ASCII.GetBytes("WAVEfmt "))
+                w.Write(16) : w.Write(CShort(1)) : w.Write(CShort(1)) : w.Write(8000) : w.Write(8000) : w.Write(CShort(1)) : w.Write(CShort(8))
+                w.Write(Text.Encoding.ASCII.GetBytes("data")) : w.Write(800) : w.Write(Enumerable.Repeat(CByte(128), 800).ToArray())
+            End Using
+            Environment.SetEnvironmentVariable("WINDIR", Windows)
+        End If
         Dim m As Global.ValleDor.MainForm = Predefinito("MainForm")
         m.Show()
         Attendi(300)
@@ -49,7 +61,7 @@ Public Module TestSupport
         AddHandler t.Tick, Sub()
                                For Each Aperta As Form In Application.OpenForms
                                    If Aperta.GetType().Name.Contains("MessageBox") AndAlso Aperta.Visible Then
-                                       Risposte.Add(String.Join(" ", From c As Control In Aperta.Controls Select c.Text))
+                                       Risposte.Add(Campo(Aperta, "msgbox_text"))
                                        Aperta.DialogResult = Risposta
                                        Exit For
                                    End If

@@ -25,4 +25,74 @@ Public Class TileTests
         Assert.Equal("Nuova Tile", m.TaskAttuale)
         Assert.Equal("", m.textBox2.Text)
     End Sub
+
+    <Fact>
+    Public Sub SecondTileTakesNextFreeID()
+        Dim m = Avvia()
+        CreaTile(m, "Uno", "C:\uno.exe")
+        CreaTile(m, "Due", "C:\due.exe")
+        Assert.True(File.Exists(Lnk(m, "Due", "00000001")))
+        Assert.Contains("C:\due.exe", File.ReadAllText(m.ValleDorPath & "00000001\Launcher.vbs"))
+    End Sub
+
+    <Fact>
+    Public Sub EmptyNameIsRefusedAndNothingIsWritten()
+        Dim m = Avvia()
+        CreaTile(m, "", "C:\uno.exe")
+        Assert.Equal({"Please insert the tile name."}, Risposte.ToArray())
+        Assert.False(Directory.Exists(m.ValleDorPath & "00000000"))
+        Assert.Empty(Directory.GetFiles(MenuStart(m)))
+        ' The next click checks afresh.
+        CreaTile(m, "Uno", "C:\uno.exe")
+        Assert.True(File.Exists(Lnk(m, "Uno", "00000000")))
+    End Sub
+
+    <Fact>
+    Public Sub OptionsChangeLauncherAndShortcut()
+        Dim m = Avvia()
+        m.checkBox1.Checked = True
+        m.checkBox2.Checked = True
+        m.checkBox3.Checked = True
+        m.checkBox4.Checked = True
+        CreaTile(m, "Tutto", "C:\Apps\tool.exe")
+        Dim Launcher = File.ReadAllText(m.ValleDorPath & "00000000\Launcher.vbs")
+        Assert.Contains("sCurPathLauncher = WScript.ScriptFullName", Launcher)
+        Assert.Contains("""runas""", Launcher)
+        Assert.DoesNotContain("objShell.CurrentDirectory = strAppPath", Launcher)
+        Assert.Contains("LCase(""tool.exe"")", Launcher)
+        Assert.Contains("PelleraSingleInstance.exe"" & Chr(34) & "" "" & Chr(34) & ""tool""", Launcher)
+        Assert.Contains("strArgs, 1, True" & vbCrLf & "objShell.AppActivate", Launcher)
+        Assert.Equal(2, Launcher.Split({vbCrLf & "End If" & vbCrLf}, StringSplitOptions.None).Length - 1)
+        Assert.True(File.Exists(m.ValleDorPath & "PelleraSingleInstance.exe"))
+        Dim Hex = LeggiHex(Lnk(m, "Tutto", "00000000"))
+        Assert.Contains(Campo(m, "NomeVuoto"), Hex)
+        Assert.Contains(m.StringToHex("Tutto" & Space(15)).Replace("-", "-00-"), Hex)
+
+        ' Hiding the program clears single instance and back to start.
+        m.checkBox3.Checked = True
+        m.checkBox4.Checked = True
+        m.checkBox5.Checked = True
+        CreaTile(m, "Nascosto", "C:\Apps\tool.exe")
+        Launcher = File.ReadAllText(m.ValleDorPath & "00000001\Launcher.vbs")
+        Assert.Contains("strArgs, 0, False" & vbCrLf, Launcher)
+        Assert.DoesNotContain("colProcessList", Launcher)
+        Assert.DoesNotContain("SendKeys", Launcher)
+        Assert.Contains("objShell.CurrentDirectory = strAppPath", Launcher)
+        Assert.DoesNotContain(Campo(m, "NomeVuoto"), LeggiHex(Lnk(m, "Nascosto", "00000001")))
+    End Sub
+
+    <Fact>
+    Public Sub WebAddressAndSteamLinkGoToTheirPrograms()
+        Dim m = Avvia()
+        My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\http\shell\open\command", "", """C:\Browser\browser.exe"" -- ""%1""")
+        My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\steam\shell\open\command", "", """C:\Steam\steam.exe"" -- ""%1""")
+        CreaTile(m, "Sito", "https://www.Example.com/Pagina")
+        Dim Launcher = File.ReadAllText(m.ValleDorPath & "00000000\Launcher.vbs")
+        Assert.Contains("strApp = ""C:\Browser\browser.exe""", Launcher)
+        Assert.Contains("strArgs = ""https://www.Example.com/Pagina""", Launcher)
+        CreaTile(m, "Gioco", "steam://rungameid/10")
+        Launcher = File.ReadAllText(m.ValleDorPath & "00000001\Launcher.vbs")
+        Assert.Contains("strApp = ""C:\Steam\steam.exe""", Launcher)
+        Assert.Contains("strArgs = ""steam://rungameid/10""", Launcher)
+    End Sub
 End Class
