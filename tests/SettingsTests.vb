@@ -34,7 +34,7 @@ Public Class SettingsTests
         CreaTile(m, "Due", "C:\Apps\due.exe")
         m.ManageTileList()
         Dim Prima = Tiles(m)
-        Dim Cartella = Path.Combine(Path.GetTempPath, "ValleDorExport" & Guid.NewGuid.ToString("N")) & "/"
+        Dim Cartella = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "/ValleDor exported tiles/"
         Dim b = NuovoDialogo()
         b.label7.Text = "Export tiles to: " & Cartella
         b.ExportTiles()
@@ -66,10 +66,9 @@ Public Class SettingsTests
     <Fact>
     Public Sub RemoveTilesRunsToDone()
         Dim m = Avvia()
-        CreaTile(m, "Uno", "C:\Apps\uno.exe")
         m.BottoneSettingsClick(Nothing, EventArgs.Empty)
         Dim s As Global.ValleDor.PelleraSettings = Predefinito("PelleraSettings")
-        ' Yes to "Are you sure", then OK when the files are gone; RemoveTIles runs on the fade.
+        ' Yes to "Are you sure", then OK to "files removed"; RemoveTIles runs on the fade.
         Rispondi(DialogResult.Yes, Sub()
                                        s.button1.PerformClick()
                                        Attendi(2000)
