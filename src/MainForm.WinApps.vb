@@ -2,12 +2,6 @@ Imports System.IO
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
-    ' Gives the text of an indirect string such as "@{<package>?ms-resource://...}", as the
-    ' package registry holds most DisplayName values.
-    <Runtime.InteropServices.DllImport("shlwapi.dll", CharSet:=Runtime.InteropServices.CharSet.Unicode)>
-    Private Shared Function SHLoadIndirectString(ByVal pszSource As String, ByVal pszOutBuf As System.Text.StringBuilder, ByVal cchOutBuf As Integer, ByVal ppvReserved As IntPtr) As Integer
-    End Function
-
     ' <BottoneWinAppClick>
     Public Sub BottoneWinAppClick(sender As System.Object, e As System.EventArgs)
         PelleraMMenu.Text = "4"
@@ -22,13 +16,6 @@ Partial Public Class MainForm
                     Dim Pacchetto = Pacchetti.OpenSubKey(NomePacchetto)
                     Dim NomeApp As String = Pacchetto.GetValue("DisplayName", "")
                     Dim Cartella As String = Pacchetto.GetValue("PackageRootFolder", "")
-                    If NomeApp.StartsWith("@") Then
-                        Try
-                            Dim Testo As New System.Text.StringBuilder(1024)
-                            If SHLoadIndirectString(NomeApp, Testo, Testo.Capacity, IntPtr.Zero) = 0 Then NomeApp = Testo.ToString
-                        Catch
-                        End Try
-                    End If
                     Dim Manifest As New Xml.XmlDocument
                     Manifest.LoadXml(File.ReadAllText(Cartella & "\AppxManifest.xml"))
                     ' The key's name is <Name>_<Version>_<Arch>_<ResourceId>_<PublisherId>, and the
