@@ -95,4 +95,20 @@ Public Class TileTests
         Assert.Contains("strApp = ""C:\Steam\steam.exe""", Launcher)
         Assert.Contains("strArgs = ""steam://rungameid/10""", Launcher)
     End Sub
+
+    <Fact>
+    Public Sub EveryOptionCombinationGivesAWholeScript()
+        Dim m = Avvia()
+        For Combinazione = 0 To 15
+            m.checkBox2.Checked = (Combinazione And 1) <> 0
+            m.checkBox3.Checked = (Combinazione And 2) <> 0
+            m.checkBox4.Checked = (Combinazione And 4) <> 0
+            m.checkBox5.Checked = (Combinazione And 8) <> 0
+            CreaTile(m, "Prova" & Combinazione, "C:\Apps\tool.exe")
+            Dim Righe = File.ReadAllText(m.ValleDorPath & Combinazione.ToString("D8") & "\Launcher.vbs").Split({vbCrLf}, StringSplitOptions.None)
+            Assert.DoesNotContain(Righe, Function(r) r.Contains("#@#") Or r.Contains("@PELLERA@") Or r.Contains("@OBLY") Or r.Contains("@ARGS"))
+            Assert.Equal(Righe.Count(Function(r) r.StartsWith("If ") And r.EndsWith(" Then")), Righe.Count(Function(r) r = "End If"))
+            Assert.Single(Righe, Function(r) r.StartsWith("objShell.Run Chr(34) & strApp"))
+        Next
+    End Sub
 End Class
