@@ -125,9 +125,12 @@ Partial Public Class MainForm
             checkBox3.Checked = (Pezzi(7) = "True")
             checkBox4.Checked = (Pezzi(11) = "True")
             checkBox5.Checked = (Pezzi(12) = "True")
-            ' The names Button1Click gives the tile's images.
-            textBox4.Text = ValleDorPath & Pezzi(3) & "\images\00000000000000000000000000000000000.png"
+            ' The names Button1Click gives the tile's images, as full paths: Mono's libgdiplus takes
+            ' "\" literally, and Windows keeps a full path as it is. A small image that is not there
+            ' is left empty, so Button1Click makes it from the tile image.
+            textBox4.Text = IO.Path.GetFullPath(ValleDorPath & Pezzi(3) & "\images\00000000000000000000000000000000000.png")
             textBox5.Text = ValleDorPath & Pezzi(3) & "\images\EvnoZa00000000000000000.png"
+            textBox5.Text = If(IO.File.Exists(textBox5.Text), IO.Path.GetFullPath(textBox5.Text), "")
             TaskAttuale = "Modifica Tile"
         End If
     End Sub

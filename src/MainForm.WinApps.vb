@@ -21,7 +21,8 @@ Partial Public Class MainForm
                     ' The key's name is <Name>_<Version>_<Arch>_<ResourceId>_<PublisherId>, and the
                     ' family name is <Name>_<PublisherId>.
                     Dim FamilyName As String = Manifest.GetElementsByTagName("Identity")(0).Attributes("Name").Value & "_" & NomePacchetto.Substring(NomePacchetto.LastIndexOf("_") + 1)
-                    Dim Logo As String = Cartella & "\" & Manifest.GetElementsByTagName("Logo")(0).InnerText
+                    ' A full path, which Mono's libgdiplus can open too, as in TileListSelectedValueChanged.
+                    Dim Logo As String = IO.Path.GetFullPath(Cartella & "\" & Manifest.GetElementsByTagName("Logo")(0).InnerText)
                     For Each App As Xml.XmlElement In Manifest.GetElementsByTagName("Application")
                         WindowsAppList.Items.Add(NomeApp)
                         WindowsAppListTemp.Items.Add(NomeApp & ".._ValleDor.._" & Logo & ".._ValleDor.._" & FamilyName & "!" & App.GetAttribute("Id"))

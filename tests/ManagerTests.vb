@@ -52,18 +52,27 @@ Public Class ManagerTests
     End Sub
 
     <Fact>
-    Public Sub SelectingATileFillsTheFormForEditing()
+    Public Sub SelectingATileFillsTheFormAndCreateTileSavesTheEdit()
         Dim m = Avvia()
         DueTile(m)
         m.ManageTileList()
         Seleziona(m.TileList, "Uno")
         Assert.Equal({"Uno", "C:\Apps\uno.exe", "/a ""b c""", "#E81123", "#424242"}, {m.textBox2.Text, m.textBox3.Text, m.textBox6.Text, m.label9.Text, m.label14.Text})
         Assert.Equal({False, True, True, True, False}, {m.checkBox1.Checked, m.checkBox2.Checked, m.checkBox3.Checked, m.checkBox4.Checked, m.checkBox5.Checked})
-        Assert.Equal(m.ValleDorPath & "00000000\images\00000000000000000000000000000000000.png", m.textBox4.Text)
-        Assert.Equal(m.ValleDorPath & "00000000\images\EvnoZa00000000000000000.png", m.textBox5.Text)
+        Assert.Equal(LeggiHex(ImmagineDiProva()), LeggiHex(m.textBox4.Text))
+        ' libgdiplus saved the small image under a name with "\" in it (README): Create Tile makes it again.
+        Assert.Equal("", m.textBox5.Text)
         Assert.Equal("Modifica Tile", m.TaskAttuale)
         Seleziona(m.TileList, "Due")
         Assert.Equal({True, False, False, False, True}, {m.checkBox1.Checked, m.checkBox2.Checked, m.checkBox3.Checked, m.checkBox4.Checked, m.checkBox5.Checked})
+        m.textBox2.Text = "Tre"
+        Rispondi(DialogResult.OK, Sub() m.Button1Click(Nothing, EventArgs.Empty))
+        Assert.Empty(Risposte)
+        Assert.True(File.Exists(MenuStart(m) & "Tre- ValleDor00000002.lnk"))
+        Assert.False(File.Exists(MenuStart(m) & "Due- ValleDor00000001.lnk"))
+        Assert.Contains("Tre" & D & "C:\due.exe" & D & D & "00000002" & D & "#2D8AEF" & D & "False" & D & "False" & D & "False", m.TileListTemp.Items.Cast(Of String).First(Function(v) v.StartsWith("Tre")))
+        Assert.Equal(LeggiHex(ImmagineDiProva()), LeggiHex(m.ValleDorPath & "00000002\images\00000000000000000000000000000000000.png"))
+        Assert.False(m.IsDisposed)
     End Sub
 
     <Fact>

@@ -73,7 +73,7 @@ Public Class SettingsTests
                                        s.button1.PerformClick()
                                        Attendi(2000)
                                    End Sub)
-        ' The worker stops at the Program Files drive letter here (GAPS.md 7), before deleting, and
+        ' The worker stops at the Program Files drive letter here (README, "What this machine can't run"), before deleting, and
         ' the dialog still ends as on Windows.
         Assert.Equal("removecomplete", m.BackupFunc)
         Assert.StartsWith("Are you sure", Risposte(0))

@@ -86,14 +86,20 @@ Public Class TileTests
         Dim m = Avvia()
         My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\http\shell\open\command", "", """C:\Browser\browser.exe"" -- ""%1""")
         My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\steam\shell\open\command", "", """C:\Steam\steam.exe"" -- ""%1""")
-        CreaTile(m, "Sito", "https://www.Example.com/Pagina")
-        Dim Launcher = File.ReadAllText(m.ValleDorPath & "00000000\Launcher.vbs")
-        Assert.Contains("strApp = ""C:\Browser\browser.exe""", Launcher)
-        Assert.Contains("strArgs = ""https://www.Example.com/Pagina""", Launcher)
-        CreaTile(m, "Gioco", "steam://rungameid/10")
-        Launcher = File.ReadAllText(m.ValleDorPath & "00000001\Launcher.vbs")
-        Assert.Contains("strApp = ""C:\Steam\steam.exe""", Launcher)
-        Assert.Contains("strArgs = ""steam://rungameid/10""", Launcher)
+        ' Mono keeps HKEY_CLASSES_ROOT in the machine-wide registry: the keys go when the test ends.
+        Try
+            CreaTile(m, "Sito", "https://www.Example.com/Pagina")
+            Dim Launcher = File.ReadAllText(m.ValleDorPath & "00000000\Launcher.vbs")
+            Assert.Contains("strApp = ""C:\Browser\browser.exe""", Launcher)
+            Assert.Contains("strArgs = ""https://www.Example.com/Pagina""", Launcher)
+            CreaTile(m, "Gioco", "steam://rungameid/10")
+            Launcher = File.ReadAllText(m.ValleDorPath & "00000001\Launcher.vbs")
+            Assert.Contains("strApp = ""C:\Steam\steam.exe""", Launcher)
+            Assert.Contains("strArgs = ""steam://rungameid/10""", Launcher)
+        Finally
+            My.Computer.Registry.ClassesRoot.DeleteSubKeyTree("http", False)
+            My.Computer.Registry.ClassesRoot.DeleteSubKeyTree("steam", False)
+        End Try
     End Sub
 
     <Fact>

@@ -32,17 +32,24 @@ Public Class WinAppsTests
         Dim m = ConPacchetto()
         Assert.Equal("4", m.PelleraMMenu.Text)
         Assert.Equal({"Contoso Notes and Journal"}, Lista(m, "WindowsAppList").Items.Cast(Of String))
-        Assert.Equal({"Contoso Notes and Journal.._ValleDor.._" & Environment.GetEnvironmentVariable("HOME") & "/Contoso.Notes\Assets\StoreLogo.png.._ValleDor.._" & Aumid}, Lista(m, "WindowsAppListTemp").Items.Cast(Of String))
+        Assert.Equal({"Contoso Notes and Journal.._ValleDor.._" & Environment.GetEnvironmentVariable("HOME") & "/Contoso.Notes/Assets/StoreLogo.png.._ValleDor.._" & Aumid}, Lista(m, "WindowsAppListTemp").Items.Cast(Of String))
     End Sub
 
     <Fact>
-    Public Sub SelectingAppFillsTheForm()
+    Public Sub SelectingAppFillsTheFormAndMakesItsTile()
         Dim m = ConPacchetto()
         Lista(m, "WindowsAppList").SelectedIndex = 0
         Assert.Equal("Contoso Notes and Jo", m.textBox2.Text)
         Assert.Equal(m.ValleDorPath & "ValleDor App Launcher.exe", m.textBox3.Text)
         Assert.Equal(Aumid, m.textBox6.Text)
-        Assert.EndsWith("/Contoso.Notes\Assets\StoreLogo.png", m.textBox4.Text)
+        Rispondi(DialogResult.OK, Sub() m.Button1Click(Nothing, EventArgs.Empty))
+        Assert.Empty(Risposte)
+        Assert.Equal(LeggiHex(ImmagineDiProva()), LeggiHex(m.ValleDorPath & "00000000\images\00000000000000000000000000000000000.png"))
+        Dim Launcher = File.ReadAllText(m.ValleDorPath & "00000000\Launcher.vbs")
+        Assert.Contains("strApp = """ & m.ValleDorPath & "ValleDor App Launcher.exe""", Launcher)
+        Assert.Contains("strArgs = """ & Aumid & """", Launcher)
+        Assert.True(File.Exists(m.ValleDorPath & "ValleDor App Launcher.exe"))
+        Assert.False(m.IsDisposed)
     End Sub
 
     <Fact>
@@ -52,7 +59,7 @@ Public Class WinAppsTests
         Dim Desktop = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory)
         Directory.CreateDirectory(Desktop)
         ' CreateWinAppIcon opens the logo it finds by a backslash path, which libgdiplus can't
-        ' (GAPS.md 7): without the logo it takes the system icon.
+        ' (README, "What this machine can't run"): without the logo it takes the system icon.
         File.Delete(Environment.GetEnvironmentVariable("HOME") & "/Contoso.Notes/Assets/StoreLogo.png")
         Rispondi(DialogResult.OK, Sub() m.CreateShortcutWinAppClick(Nothing, EventArgs.Empty))
         Assert.Equal({"The shortcut Contoso Notes and Journal has been created on your desktop"}, Risposte)
