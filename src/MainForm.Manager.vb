@@ -129,8 +129,8 @@ Partial Public Class MainForm
             ' "\" literally, and Windows keeps a full path as it is. A small image that is not there
             ' is left empty, so Button1Click makes it from the tile image.
             textBox4.Text = IO.Path.GetFullPath(ValleDorPath & Pezzi(3) & "\images\00000000000000000000000000000000000.png")
-            textBox5.Text = ValleDorPath & Pezzi(3) & "\images\EvnoZa00000000000000000.png"
-            textBox5.Text = If(IO.File.Exists(textBox5.Text), IO.Path.GetFullPath(textBox5.Text), "")
+            Dim Piccola As String = ValleDorPath & Pezzi(3) & "\images\EvnoZa00000000000000000.png"
+            textBox5.Text = If(IO.File.Exists(Piccola), IO.Path.GetFullPath(Piccola), "")
             TaskAttuale = "Modifica Tile"
         End If
     End Sub
