@@ -43,6 +43,7 @@ Partial Public Class MainForm
             textBox3.Text = ValleDorPath & "ValleDor App Launcher.exe"
             textBox6.Text = ArrayComponents(2)
             textBox4.Text = ArrayComponents(1)
+            TaskAttuale = "Nuova Tile"
         End If
     End Sub
     ' </WindowsAppListSelectedIndexChanged>

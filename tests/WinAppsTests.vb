@@ -36,16 +36,23 @@ Public Class WinAppsTests
     End Sub
 
     <Fact>
-    Public Sub SelectingAppFillsTheFormAndMakesItsTile()
+    Public Sub SelectingAppFillsTheFormAndMakesANewTile()
         Dim m = ConPacchetto()
+        ' A tile selected in the manager first: the app must not take its place.
+        CreaTile(m, "Orig", "C:\Apps\orig.exe")
+        m.ManageTileList()
+        m.TileList.SelectedIndex = 0
+        m.BottoneWinAppClick(Nothing, EventArgs.Empty)
         Lista(m, "WindowsAppList").SelectedIndex = 0
         Assert.Equal("Contoso Notes and Jo", m.textBox2.Text)
         Assert.Equal(m.ValleDorPath & "ValleDor App Launcher.exe", m.textBox3.Text)
         Assert.Equal(Aumid, m.textBox6.Text)
         Rispondi(DialogResult.OK, Sub() m.Button1Click(Nothing, EventArgs.Empty))
         Assert.Empty(Risposte)
-        Assert.Equal(LeggiHex(ImmagineDiProva()), LeggiHex(m.ValleDorPath & "00000000\images\00000000000000000000000000000000000.png"))
-        Dim Launcher = File.ReadAllText(m.ValleDorPath & "00000000\Launcher.vbs")
+        Assert.True(File.Exists(MenuStart(m) & "Orig- ValleDor00000000.lnk"))
+        Assert.True(File.Exists(MenuStart(m) & "Contoso Notes and Jo- ValleDor00000001.lnk"))
+        Assert.Equal(LeggiHex(ImmagineDiProva()), LeggiHex(m.ValleDorPath & "00000001\images\00000000000000000000000000000000000.png"))
+        Dim Launcher = File.ReadAllText(m.ValleDorPath & "00000001\Launcher.vbs")
         Assert.Contains("strApp = """ & m.ValleDorPath & "ValleDor App Launcher.exe""", Launcher)
         Assert.Contains("strArgs = """ & Aumid & """", Launcher)
         Assert.True(File.Exists(m.ValleDorPath & "ValleDor App Launcher.exe"))
