@@ -434,7 +434,7 @@ Partial Public Class MainForm
                     icone = New Global.ValleDor.ValleDor.Icons.IconExtractor(ProgramPath)
                 Catch
                 End Try
-                Dim estrai As System.Drawing.Icon()
+                Dim estrai As System.Drawing.Icon() = {}
                 Try
                     estrai = icone.SplitIcon(icone.GetIcon(0))
                 Catch

@@ -55,7 +55,7 @@ Partial Public Class MainForm
 	''' locale if the thread locale was changed.
 	''' </summary>
 	<DllImport("kernel32", SetLastError:=True, CharSet:=CharSet.Ansi, ExactSpelling:=True, EntryPoint:="GetThreadLocale")>
-	Private Shared Function GetThreadLocale() As Long
+	Private Shared Function GetThreadLocale() As Integer
 	End Function
 	''' <summary>
 	''' Tells the shell that items changed so Explorer can refresh its views. How dwItem1 and

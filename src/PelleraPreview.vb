@@ -43,9 +43,11 @@ Private Sub ResizeImageWithAspect(ByVal fileName As String, ByVal outputFileName
     Else
     width=CInt(Math.Truncate (heigth/ vp))
     End If
-    Dim bmp As New Bitmap(width, heigth, img.PixelFormat)
+    Dim bmp As New Bitmap(width, heigth)
     Dim g As Graphics = Graphics.FromImage(bmp)
     g.DrawImage(img, 0, 0, width, heigth)
+    g.Dispose()
+    img.Dispose()
     Me.pictureBox1.Image = DirectCast(bmp, Image)
 
 End Sub

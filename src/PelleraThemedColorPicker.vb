@@ -157,7 +157,7 @@ Public Partial Class PelleraThemedColorPicker
 	End Sub
 	Sub PictureBox1Click(ByVal sender As Object, ByVal e As MouseEventArgs)
 		Try
-			Dim source As New Bitmap(Me.pictureBox1.Image)
+			Dim source As Bitmap = Me.pictureBox1.Image
 			Dim color As Color = source.GetPixel(e.X, e.Y)
 			Dim red, green, blue
 			' A GetPixel color is unnamed, so its ToString has the form "Color [A=255, R=10,
@@ -176,7 +176,9 @@ Public Partial Class PelleraThemedColorPicker
 			' PictureBox2Click replaces the shade square's image with a flattened snapshot, so the
 			' gradient overlay is reloaded here to let the new hue in BackColor show through it
 			' again.
+			Dim oldImage As Image = pictureBox2.Image
 			pictureBox2.Image = bitmap__1
+			If oldImage IsNot Nothing Then oldImage.Dispose()
 			pictureBox2.BackColor = ColorTranslator.FromHtml(ConvertRGBToHTMLColor(red, green, blue))
 		Catch
 		End Try
@@ -184,7 +186,7 @@ Public Partial Class PelleraThemedColorPicker
 	Sub PictureBox1MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs)
 		If e.Button = MouseButtons.Left Then
 			Try
-				Dim source As New Bitmap(Me.pictureBox1.Image)
+				Dim source As Bitmap = Me.pictureBox1.Image
 				' While dragging, the pointer can leave the control and give coordinates outside
 				' the bitmap; GetPixel then throws and the Catch skips that move.
 				Dim color As Color = source.GetPixel(e.X, e.Y)
@@ -200,7 +202,9 @@ Public Partial Class PelleraThemedColorPicker
 				blue = blue(0)
 				Dim stream As Stream = Me.GetType().Assembly.GetManifestResourceStream("ValleDor.PelleraCpGrad.png")
 				Dim bitmap__1 As New Bitmap(stream)
+				Dim oldImage As Image = pictureBox2.Image
 				pictureBox2.Image = bitmap__1
+				If oldImage IsNot Nothing Then oldImage.Dispose()
 				pictureBox2.BackColor = ColorTranslator.FromHtml(ConvertRGBToHTMLColor(red, green, blue))
 			Catch
 			End Try
@@ -214,8 +218,10 @@ Public Partial Class PelleraThemedColorPicker
 			' DrawToBitmap captures the hue BackColor and the overlay together, so GetPixel reads
 			' the blended shade the user sees rather than the overlay pixel alone.
 			pictureBox2.DrawToBitmap(bitmap__1, pictureBox2.ClientRectangle)
+			Dim oldImage As Image = pictureBox2.Image
 			pictureBox2.Image = bitmap__1
-			Dim source As New Bitmap(pictureBox2.Image)
+			If oldImage IsNot Nothing Then oldImage.Dispose()
+			Dim source As Bitmap = pictureBox2.Image
 			Dim color As Color = source.GetPixel(e.X, e.Y)
 			Dim red, green, blue
 			red = Split(color.ToString, "R=")
@@ -240,8 +246,10 @@ Public Partial Class PelleraThemedColorPicker
 			Try
 				Dim bitmap__1 As New Bitmap(pictureBox2.Width, pictureBox2.Height)
 				pictureBox2.DrawToBitmap(bitmap__1, pictureBox2.ClientRectangle)
+				Dim oldImage As Image = pictureBox2.Image
 				pictureBox2.Image = bitmap__1
-				Dim source As New Bitmap(pictureBox2.Image)
+				If oldImage IsNot Nothing Then oldImage.Dispose()
+				Dim source As Bitmap = pictureBox2.Image
 				Dim color As Color = source.GetPixel(e.X, e.Y)
 				Dim red, green, blue
 				red = Split(color.ToString, "R=")

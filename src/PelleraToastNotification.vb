@@ -25,12 +25,15 @@ Public Partial Class PelleraToastNotification : Inherits Form
 		
 		' Width comes from h and height from w. For a 200x100 image with adapt 120, aspect is 0.5,
 		' h becomes 240 and the bitmap is 240x120.
-		Dim resizedSource As Bitmap = New Bitmap(h, w, sourceImage.PixelFormat)
+		Dim resizedSource As Bitmap = New Bitmap(h, w)
 		
 		g2 = Graphics.FromImage(resizedSource)
 		g2.DrawImage(sourceImage, 0, 0, h, w)
+		g2.Dispose()
+		sourceImage.Dispose()
 		
 		bm = New Bitmap(resizedSource)
+		resizedSource.Dispose()
 		
 		Dim height As Integer
 		Dim width As Integer
@@ -159,7 +162,7 @@ Public Partial Class PelleraToastNotification : Inherits Form
 				Dim bm As Bitmap
 				Dim bm2 As Bitmap
 				Dim g As Graphics
-				bm = New Bitmap(myStream)
+				bm = b
 				
 				Dim height As Integer
 				Dim width As Integer
@@ -209,6 +212,7 @@ Public Partial Class PelleraToastNotification : Inherits Form
 		b = New Bitmap(myStream)
 		
 		e.Graphics.DrawImage(b, New Point(0,0))
+		b.Dispose()
 		
 	End Sub
 	
@@ -224,6 +228,7 @@ Public Partial Class PelleraToastNotification : Inherits Form
 		b = New Bitmap(myStream)
 		
 		e.Graphics.DrawImage(b, New Point(0,0))
+		b.Dispose()
 		
 	End Sub
 	

@@ -49,4 +49,51 @@ Public Class ControlsTests
         Assert.Null(m.pictureBox19.BackgroundImage)
         Assert.Equal("Nuova Tile", m.TaskAttuale)
     End Sub
+
+    <Fact>
+    Public Sub PaletteTileImageShowsInPreviewAndToast()
+        Dim m = Avvia()
+        Dim Gif = Path.Combine(Path.GetTempPath, "ValleDorTest.gif")
+        Using b As New Bitmap(40, 30)
+            Using g = Graphics.FromImage(b)
+                g.Clear(Color.Red)
+            End Using
+            b.Save(Gif, Imaging.ImageFormat.Gif)
+        End Using
+        m.PreviewButtonClick(Nothing, EventArgs.Empty)
+        m.textBox2.Text = "Gif"
+        m.textBox3.Text = "C:\gif.exe"
+        m.textBox4.Text = Gif
+        Dim Anteprima As Bitmap = Campo(Predefinito("PelleraPreview"), "pictureBox1").Image
+        Using Originale As New Bitmap(Gif)
+            Assert.Equal(Originale.GetPixel(5, 5), Anteprima.GetPixel(5, 5))
+        End Using
+        Rispondi(DialogResult.OK, Sub() m.Button1Click(Nothing, EventArgs.Empty))
+        Assert.NotNull(Campo(Predefinito("PelleraToastNotification"), "pictureBox1").Image)
+    End Sub
+
+    <Fact>
+    Public Sub ColourPickerDragsPickTheShownShadeAndFreeTheImagesTheyReplace()
+        Dim m = Avvia()
+        m.Button3Click(Nothing, EventArgs.Empty)
+        Dim p As Global.ValleDor.PelleraThemedColorPicker = Predefinito("PelleraThemedColorPicker")
+        Dim Tinta As PictureBox = Campo(p, "pictureBox1")
+        Dim Sfumatura As PictureBox = Campo(p, "pictureBox2")
+        ' The hue image is art, left out of the resx: the test gives it a plain red one.
+        Tinta.Image = New Bitmap(20, 20)
+        Using g = Graphics.FromImage(Tinta.Image)
+            g.Clear(Color.Red)
+        End Using
+        Dim Trascina As New MouseEventArgs(MouseButtons.Left, 0, 5, 5, 0)
+        p.PictureBox1MouseMove(Tinta, Trascina)
+        Dim Prima As Image = Sfumatura.Image
+        p.PictureBox1MouseMove(Tinta, Trascina)
+        Assert.Equal(Color.Red.ToArgb, Sfumatura.BackColor.ToArgb)
+        Assert.Throws(Of ArgumentException)(Function() Prima.Width)
+        Prima = Sfumatura.Image
+        p.PictureBox2MouseMove(Sfumatura, Trascina)
+        Assert.Throws(Of ArgumentException)(Function() Prima.Width)
+        Assert.Equal(CType(Sfumatura.Image, Bitmap).GetPixel(5, 5).ToArgb, Campo(p, "pictureBox4").BackColor.ToArgb)
+        p.Close()
+    End Sub
 End Class
