@@ -98,15 +98,15 @@ Public Class BackUpDialog
         For Each C2 In Me.Controls
             Dim ob
             Try
-                ' Where the decimal separator is a comma, only the whole part is kept. For example
-                ' 8,25 becomes 8, which is 6.4pt at 120 DPI.
+                ' Where the decimal separator is a comma, the parts are joined back into the whole
+                ' size. For example 8,25 stays 8.25, which is 6.6pt at 120 DPI.
                 If C2.Font.Size.ToString.Contains(",") Then 'in that case i get the size in  7.8 format ( ex: Arial,7.5 instwad of 7.5)
                     ob = C2.Font.Size
                     ob = Split(ob, ",")
-                    ob = ob(0)
-                    C2.Font = New Font(C2.Font.Name, ((ob / Pellera_DpiX) * 96))
+                    ob = CSng(Join(ob, ","))
+                    C2.Font = New Font(C2.Font.Name, ((ob / Pellera_DpiX) * 96), C2.Font.Style)
                 Else
-                    C2.Font = New Font(C2.Font.Name, ((C2.Font.Size / Pellera_DpiX) * 96))
+                    C2.Font = New Font(C2.Font.Name, ((C2.Font.Size / Pellera_DpiX) * 96), C2.Font.Style)
                 End If
             Catch
             End Try
@@ -201,6 +201,7 @@ Public Class BackUpDialog
                 Application.DoEvents()
                 progressBar1.Value += 1
             Catch
+                MessageBox.Show("Unable to export the tile: " & Split(MainForm.TileListTemp.Items(TempNum).ToString, ".._ValleDor.._")(0), "ValleDor", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Application.DoEvents()
                 progressBar1.Value += 1
             End Try

@@ -40,18 +40,18 @@ Partial Public Class ChooseDialog
                       ' A control whose font cannot be rebuilt keeps its old one, and the loop
                       ' goes on.
                       Try
-			' Where the decimal separator is a comma, only the whole part is kept: 13,25 at 120
-			' DPI gives 13 / 120 * 96 = 10.4 points, against 10.6 for 13.25.
+			' Where the decimal separator is a comma, the parts are joined back into the whole
+			' size: 13,25 at 120 DPI gives 13.25 / 120 * 96 = 10.6 points.
 			If Objt.Font.Size.ToString.Contains(",") Then
 				  
                           Dim Font_Size As Object = Objt.Font.Size
                           Font_Size = Split(Font_Size, ",")
-                          Font_Size = Font_Size(0)
+                          Font_Size = CSng(Join(Font_Size, ","))
                           
-                            Objt.Font = New System.Drawing.Font(Objt.Font.Name, ((Font_Size / Pellera_DpiX) * 96))
+                            Objt.Font = New System.Drawing.Font(Objt.Font.Name, ((Font_Size / Pellera_DpiX) * 96), Objt.Font.Style)
                           
 			Else
-                              Objt.Font = New System.Drawing.Font(Objt.Font.Name, CSng(((CSng(Objt.Font.Size) / Pellera_DpiX) * 96)))
+                              Objt.Font = New System.Drawing.Font(Objt.Font.Name, CSng(((CSng(Objt.Font.Size) / Pellera_DpiX) * 96)), Objt.Font.Style)
                           
 			End If
 		Catch

@@ -53,12 +53,12 @@ End If
 				  
                           Dim Font_Size As Object = Objt.Font.Size
                           Font_Size = Split(Font_Size, ",")
-                          Font_Size = Font_Size(0)
+                          Font_Size = CSng(Join(Font_Size, ","))
                           
-                            Objt.Font = New System.Drawing.Font(Objt.Font.Name, ((Font_Size / Pellera_DpiX) * 96))
+                            Objt.Font = New System.Drawing.Font(Objt.Font.Name, ((Font_Size / Pellera_DpiX) * 96), Objt.Font.Style)
                           
 			Else
-                              Objt.Font = New System.Drawing.Font(Objt.Font.Name, CSng(((CSng(Objt.Font.Size) / Pellera_DpiX) * 96)))
+                              Objt.Font = New System.Drawing.Font(Objt.Font.Name, CSng(((CSng(Objt.Font.Size) / Pellera_DpiX) * 96)), Objt.Font.Style)
                           
 			End If
 		Catch

@@ -25,15 +25,15 @@ Public Partial Class CommandLineHelp
 		Dim FontSize As Object
 		For Each ctrl As Control In Me.Controls
 			Try
-				' A comma decimal part is dropped, so 10,5 scales as 10.
+				' A comma decimal part is joined back, so 10,5 scales as 10.5.
 				If ctrl.Font.Size.ToString.Contains(",") Then
 					FontSize = ctrl.Font.Size
 					FontSize = Split(CType(FontSize, String), ",")
-					FontSize = FontSize(0)
-					' 12 pt at 144 DPI becomes 8; style reverts to Regular.
-					ctrl.Font = New System.Drawing.Font(ctrl.Font.Name, CType((FontSize / Me.Pellera_DpiX) * 96, Single))
+					FontSize = CSng(Join(FontSize, ","))
+					' 12 pt at 144 DPI becomes 8, in the same style.
+					ctrl.Font = New System.Drawing.Font(ctrl.Font.Name, CType((FontSize / Me.Pellera_DpiX) * 96, Single), ctrl.Font.Style)
 				Else
-					ctrl.Font = New System.Drawing.Font(ctrl.Font.Name, CType((ctrl.Font.Size / Me.Pellera_DpiX) * 96, Single))
+					ctrl.Font = New System.Drawing.Font(ctrl.Font.Name, CType((ctrl.Font.Size / Me.Pellera_DpiX) * 96, Single), ctrl.Font.Style)
 				End If
 			Catch
 			End Try

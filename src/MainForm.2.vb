@@ -102,7 +102,7 @@ Partial Public Class MainForm
             Try
                 ' Each case-insensitive match is rewritten in lower case, and the rest of the
                 ' address keeps its case.
-                textBox3.Text = System.Text.RegularExpressions.Regex.Replace(textBox3.Text, "www.", "www.", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
+                textBox3.Text = System.Text.RegularExpressions.Regex.Replace(textBox3.Text, "www\.", "www.", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
                 checkBox2.Checked = False
                 checkBox3.Checked = False
                 checkBox4.Checked = False

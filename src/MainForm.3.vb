@@ -16,9 +16,10 @@ Label11.BackColor = Color.FromArgb(255, 66, 66, 70)
 If textBox2.Text = "" Then
 If _isCommandLine = "si" Then
 	MessageBox.Show("Please insert the tile name.", "ValleDor", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-	' Close does not leave this handler, so execution carries on through the checks below. Ricorda
-	' = "no" is what keeps the tile from being written.
+	' Close does not leave this handler; Return does, so the warning is shown once and no tile is
+	' written.
 	Close()
+	Return
 End If
 If BackupFunc = "Import" Then
 ' During an import, a failed check is silent and only marks the tile to be skipped.
@@ -32,6 +33,7 @@ If textBox3.Text = "" Then
 If _isCommandLine = "si" Then
 	MessageBox.Show("Please select the program.", "ValleDor", MessageBoxButtons.OK, MessageBoxIcon.Warning)
 	Close()
+	Return
 End If
 If BackupFunc = "Import" Then
 Ricorda = "no"
@@ -44,6 +46,7 @@ If textBox4.Text = "" Then
 If _isCommandLine = "si" Then
 	MessageBox.Show("Please select the tile image.", "ValleDor", MessageBoxButtons.OK, MessageBoxIcon.Warning)
 	Close()
+	Return
 End If
 If BackupFunc = "Import" Then
 Ricorda = "no"
@@ -326,6 +329,7 @@ referenceName = referenceName.Replace("ValleDor: ", "")
 Dim st As Stream = Me.GetType().Assembly.GetManifestResourceStream("ValleDor." & referenceName)
 Dim bmp As New Bitmap(st)
 bmp.Save(ValleDorPath & EvnoZaID & "\images\00000000000000000000000000000000000.png", System.Drawing.Imaging.ImageFormat.Png)
+bmp.Dispose()
 Else
 Try
 Dim BigIcon As FileInfo = New FileInfo(textBox4.Text)
@@ -334,18 +338,21 @@ Dim FileSize As Long = BigIcon.Length
 ' not a readable image to the Catch.
 If FileSize < 204800 Then
 Dim bmp As New Bitmap(textBox4.Text)
+bmp.Dispose()
 IO.File.Copy(textBox4.Text, ValleDorPath & EvnoZaID & "\images\00000000000000000000000000000000000.png")
 End If
 Catch
 	MessageBox.Show("Unable to copy the image file: " & textBox4.Text, "ValleDor", MessageBoxButtons.OK, MessageBoxIcon.Error)
 Close
+Return
 End Try
 
 Try
 Dim BigIcon As FileInfo = New FileInfo(textBox4.Text)
 Dim ghhm As Long = BigIcon.Length
-' Larger files are stretched to 120 by 120 pixels without keeping the aspect ratio.
-If ghhm > 204800 Then
+' Files of 204800 bytes and more are stretched to 120 by 120 pixels without keeping the
+' aspect ratio.
+If ghhm >= 204800 Then
 Dim bmp As New Bitmap(textBox4.Text)
 Dim newW As Integer = 120
 Dim newH As Integer = 120
@@ -361,6 +368,7 @@ End If
 Catch
 	MessageBox.Show("Unable to copy the image file: " & textBox4.Text, "ValleDor", MessageBoxButtons.OK, MessageBoxIcon.Error)
 Close
+Return
 End Try
 End If
 
@@ -377,6 +385,7 @@ Dim bmp As New Bitmap(st)
 ' The small image is saved under two file names with the same content.
 bmp.Save(ValleDorPath & EvnoZaID & "\images\EvnoZa00000000000000000.png", System.Drawing.Imaging.ImageFormat.Png)
 bmp.Save(ValleDorPath & EvnoZaID & "\images\EvnoZa0000000000000000.png", System.Drawing.Imaging.ImageFormat.Png)
+bmp.Dispose()
 Else
 	
 Try
@@ -396,6 +405,7 @@ resizedBmp.Dispose()
 Catch
 	MessageBox.Show("Unable to copy the image file: " & textBox5.Text, "ValleDor", MessageBoxButtons.OK, MessageBoxIcon.Error)
 Close
+Return
 End Try
 
 End If
@@ -442,6 +452,7 @@ End If
 Catch
 	MessageBox.Show("Unable to copy the image file: " & textBox4.Text, "ValleDor", MessageBoxButtons.OK, MessageBoxIcon.Error)
 Close
+Return
 End Try
 End If
 Dim FinalCodeSplittedProt() As String

@@ -110,6 +110,7 @@ Partial Public Class MainForm
     Public Sub PreviewButtonMouseEnter(sender As System.Object, e As System.EventArgs)
         Dim myStream As System.IO.Stream = Me.GetType.Assembly.GetManifestResourceStream("ValleDor.PreviewHover.png")
         Dim bmp As New Bitmap(myStream)
+        If PreviewButton.BackgroundImage IsNot Nothing Then PreviewButton.BackgroundImage.Dispose()
         PreviewButton.BackgroundImage = bmp
         HelpLabel.Text = "Toggle preview"
         HelpLabel.Visible = True
@@ -120,6 +121,7 @@ Partial Public Class MainForm
     Public Sub PreviewButtonMouseHover(sender As System.Object, e As System.EventArgs)
         Dim myStream As System.IO.Stream = Me.GetType.Assembly.GetManifestResourceStream("ValleDor.PreviewHover.png")
         Dim bmp As New Bitmap(myStream)
+        If PreviewButton.BackgroundImage IsNot Nothing Then PreviewButton.BackgroundImage.Dispose()
         PreviewButton.BackgroundImage = bmp
         HelpLabel.Text = "Toggle preview"
         HelpLabel.Visible = True
@@ -130,6 +132,7 @@ Partial Public Class MainForm
     Public Sub PreviewButtonMouseLeave(sender As System.Object, e As System.EventArgs)
         Dim myStream As System.IO.Stream = Me.GetType.Assembly.GetManifestResourceStream("ValleDor.PreviewNormale.png")
         Dim bmp As New Bitmap(myStream)
+        If PreviewButton.BackgroundImage IsNot Nothing Then PreviewButton.BackgroundImage.Dispose()
         PreviewButton.BackgroundImage = bmp
         HelpLabel.Visible = False
     End Sub
@@ -187,6 +190,7 @@ Partial Public Class MainForm
     Public Sub BottoneSettingsMouseEnter(sender As System.Object, e As System.EventArgs)
         Dim myStream As System.IO.Stream = Me.GetType.Assembly.GetManifestResourceStream("ValleDor.SettingsHover.png")
         Dim bmp As New Bitmap(myStream)
+        If BottoneSettings.BackgroundImage IsNot Nothing Then BottoneSettings.BackgroundImage.Dispose()
         BottoneSettings.BackgroundImage = bmp
         HelpLabel.Text = "Settings"
         HelpLabel.Visible = True
@@ -197,6 +201,7 @@ Partial Public Class MainForm
     Public Sub BottoneSettingsMouseHover(sender As System.Object, e As System.EventArgs)
         Dim myStream As System.IO.Stream = Me.GetType.Assembly.GetManifestResourceStream("ValleDor.SettingsHover.png")
         Dim bmp As New Bitmap(myStream)
+        If BottoneSettings.BackgroundImage IsNot Nothing Then BottoneSettings.BackgroundImage.Dispose()
         BottoneSettings.BackgroundImage = bmp
         HelpLabel.Text = "Settings"
     End Sub
@@ -206,6 +211,7 @@ Partial Public Class MainForm
     Public Sub BottoneSettingsMouseLeave(sender As System.Object, e As System.EventArgs)
         Dim myStream As System.IO.Stream = Me.GetType.Assembly.GetManifestResourceStream("ValleDor.SettingsNormale.png")
         Dim bmp As New Bitmap(myStream)
+        If BottoneSettings.BackgroundImage IsNot Nothing Then BottoneSettings.BackgroundImage.Dispose()
         BottoneSettings.BackgroundImage = bmp
         HelpLabel.Visible = False
     End Sub

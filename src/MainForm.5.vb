@@ -100,7 +100,7 @@ Partial Public Class MainForm
             For indexFilesystem2 = 0 To files.Length - 1
                 If files(indexFilesystem2).ToString.Contains("- ValleDor") Then
                     Try
-                        File.Delete(System.Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData) + "\Microsoft\Windows\Start Menu\Programs\" + files(indexFilesystem2).ToString)
+                        File.Delete(files(indexFilesystem2).FullName)
                     Catch
                     End Try
                 End If
@@ -115,6 +115,20 @@ Partial Public Class MainForm
                 If ShortctfilesNeverUsed(indexFilesystem3).ToString.Contains("- ValleDor") Then
                     Try
                         File.Delete(SystemDrive + ":\ProgramData\Microsoft\Windows\Start Menu\" + ShortctfilesNeverUsed(indexFilesystem3).ToString)
+                    Catch
+                    End Try
+                End If
+            Next
+        Catch
+        End Try
+
+        Dim indexFilesystem4 As Integer
+
+        Try
+            For indexFilesystem4 = 0 To files2.Length - 1
+                If files2(indexFilesystem4).ToString.Contains("- ValleDor") Then
+                    Try
+                        File.Delete(files2(indexFilesystem4).FullName)
                     Catch
                     End Try
                 End If
@@ -168,6 +182,7 @@ Partial Public Class MainForm
                 If tSubKey IsNot Nothing Then tSubKey.Dispose()
             End Try
         Next
+        RegKey.Close()
         'fine blocco cancella 
     End Sub
     Public Sub BackgroundWorker1RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs)
@@ -269,6 +284,8 @@ Partial Public Class MainForm
                 Dim g As Graphics = Graphics.FromImage(i)
                 g.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBilinear
                 g.DrawImage(bit, 0, 0, Size - 1, Size - 1)
+                g.Dispose()
+                bit.Dispose()
                 bit = i
 
                 bit.Save(ValleDorPath + "\Icons\" + NomeApp + "-" + Size.ToString + ".ico", System.Drawing.Imaging.ImageFormat.Bmp)
@@ -499,14 +516,14 @@ Partial Public Class MainForm
                 If Ctrl.Font.Size.ToString.Contains(",") Then
                     Pellera_Size = Ctrl.Font.Size
                     Pellera_Size = Split(Pellera_Size, ",", -1)
-                    Pellera_Size = Pellera_Size(0)
-                    ' Only the digits before the comma are kept, so 9,75 becomes 9, and at 120 DPI
-                    ' that gives 9 / 120 * 96 = 7.2.
-                    Ctrl.Font = New Font(Ctrl.Font.Name, ((Pellera_Size / Pellera_DpiX) * 96))
+                    Pellera_Size = CSng(Join(Pellera_Size, ","))
+                    ' The parts are joined back into the whole size, so 9,75 stays 9.75, and at 120
+                    ' DPI that gives 9.75 / 120 * 96 = 7.8.
+                    Ctrl.Font = New Font(Ctrl.Font.Name, ((Pellera_Size / Pellera_DpiX) * 96), Ctrl.Font.Style)
                 Else
                     ' Sizes are scaled by 96 / DPI, so at 120 DPI a 12 point font becomes 9.6
                     ' points.
-                    Ctrl.Font = New Font(Ctrl.Font.Name, ((Ctrl.Font.Size / Pellera_DpiX) * 96))
+                    Ctrl.Font = New Font(Ctrl.Font.Name, ((Ctrl.Font.Size / Pellera_DpiX) * 96), Ctrl.Font.Style)
                 End If
             Catch
             End Try

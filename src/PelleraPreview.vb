@@ -96,15 +96,15 @@ Private Sub SetControls()
         Dim fontSize As Object
         For Each i In Me.Controls
             Try
-                ' With a comma decimal separator the fraction is dropped before scaling, so 9,75
-                ' is treated as 9.
+                ' With a comma decimal separator the parts are joined back before scaling, so 9,75
+                ' is treated as 9.75.
                 If i.Font.Size.ToString.Contains(",") Then
                     fontSize = i.Font.Size
                     fontSize = Split(fontSize, ",")
-                    fontSize = fontSize(0)
-                    i.Font = New Font(i.Font.Name, (fontSize / Pellera_DpiX) * 96)
+                    fontSize = CSng(Join(fontSize, ","))
+                    i.Font = New Font(i.Font.Name, (fontSize / Pellera_DpiX) * 96, i.Font.Style)
                 Else
-                    i.Font = New Font(i.Font.Name, (i.Font.Size / Pellera_DpiX) * 96)
+                    i.Font = New Font(i.Font.Name, (i.Font.Size / Pellera_DpiX) * 96, i.Font.Style)
                 End If
             Catch
             End Try
@@ -236,6 +236,7 @@ Public Sub BottoneIndietroMouseEnter(sender As Object, e As EventArgs) Handles B
       
       Dim bm As New Bitmap(bStream)
        bm.RotateFlip(RotateFlipType.Rotate90FlipX)
+      If Me.BottoneIndietro.BackgroundImage IsNot Nothing Then Me.BottoneIndietro.BackgroundImage.Dispose()
       Me.BottoneIndietro.BackgroundImage = bm
 End Sub
 Public Sub BottoneIndietroMouseHover(sender As Object, e As EventArgs) Handles BottoneIndietro.MouseHover
@@ -243,6 +244,7 @@ Public Sub BottoneIndietroMouseHover(sender As Object, e As EventArgs) Handles B
       
       Dim bm As New Bitmap(bStream)
    bm.RotateFlip(RotateFlipType.Rotate90FlipX)
+      If Me.BottoneIndietro.BackgroundImage IsNot Nothing Then Me.BottoneIndietro.BackgroundImage.Dispose()
       Me.BottoneIndietro.BackgroundImage = bm
 End Sub
 Public Sub BottoneIndietroMouseLeave(sender As Object, e As EventArgs) Handles BottoneIndietro.MouseLeave
@@ -250,6 +252,7 @@ Public Sub BottoneIndietroMouseLeave(sender As Object, e As EventArgs) Handles B
       
       Dim bm As New Bitmap(bStream)
         bm.RotateFlip(RotateFlipType.Rotate90FlipX)
+      If Me.BottoneIndietro.BackgroundImage IsNot Nothing Then Me.BottoneIndietro.BackgroundImage.Dispose()
       Me.BottoneIndietro.BackgroundImage = bm
 End Sub
 Public Sub BottoneIndietroClick(sender As Object, e As EventArgs) Handles BottoneIndietro.Click
@@ -260,6 +263,7 @@ Public Sub BottoneOpacitaMouseEnter(sender As Object, e As EventArgs) Handles Bo
       Dim bStream As System.IO.Stream = Me.GetType().Assembly.GetManifestResourceStream("ValleDor.OpacitaHover.png")
       
       Dim bm As New Bitmap(bStream)
+      If Me.BottoneOpacita.BackgroundImage IsNot Nothing Then Me.BottoneOpacita.BackgroundImage.Dispose()
       Me.BottoneOpacita.BackgroundImage = bm
       ' The hint is shown on MainForm's HelpLabel, and MouseLeave hides it again.
       MainForm.HelpLabel.Text= "Toggle opacity"
@@ -270,6 +274,7 @@ Public Sub BottoneOpacitaMouseHover(sender As Object, e As EventArgs) Handles Bo
       Dim bStream As System.IO.Stream = Me.GetType().Assembly.GetManifestResourceStream("ValleDor.OpacitaHover.png")
       
       Dim bm As New Bitmap(bStream)
+      If Me.BottoneOpacita.BackgroundImage IsNot Nothing Then Me.BottoneOpacita.BackgroundImage.Dispose()
       Me.BottoneOpacita.BackgroundImage = bm
       MainForm.HelpLabel.Text= "Toggle opacity"
 End Sub
@@ -277,6 +282,7 @@ Public Sub BottoneOpacitaMouseLeave(sender As Object, e As EventArgs) Handles Bo
           Dim bStream As System.IO.Stream = Me.GetType().Assembly.GetManifestResourceStream("ValleDor.OpacitaNormale.png")
       
       Dim bm As New Bitmap(bStream)
+      If Me.BottoneOpacita.BackgroundImage IsNot Nothing Then Me.BottoneOpacita.BackgroundImage.Dispose()
       Me.BottoneOpacita.BackgroundImage = bm
         MainForm.HelpLabel.Visible=false
 End Sub

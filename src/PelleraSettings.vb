@@ -30,14 +30,14 @@ Public Class PelleraSettings
         For Each C2 In Me.Controls
             Dim ob
             Try
-                ' Where the decimal separator is a comma, only the whole part is kept.
+                ' Where the decimal separator is a comma, the parts are joined back into the whole size.
                 If C2.Font.Size.ToString.Contains(",") Then
                     ob = C2.Font.Size
                     ob = Split(ob, ",")
-                    ob = ob(0)
-                    C2.Font = New Font(C2.Font.Name, ((ob / Pellera_DpiX) * 96))
+                    ob = CSng(Join(ob, ","))
+                    C2.Font = New Font(C2.Font.Name, ((ob / Pellera_DpiX) * 96), C2.Font.Style)
                 Else
-                    C2.Font = New Font(C2.Font.Name, ((C2.Font.Size / Pellera_DpiX) * 96))
+                    C2.Font = New Font(C2.Font.Name, ((C2.Font.Size / Pellera_DpiX) * 96), C2.Font.Style)
                 End If
             Catch
             End Try

@@ -80,17 +80,17 @@ Public Partial Class PelleraThemedColorPicker
 		Dim fontsize
 		For Each cntrl In Me.Controls
 			Try
-				' Where the size prints with a comma decimal separator, only the whole part is
-				' scaled: 8,25 becomes 8, which is 6.4 at 120 DPI.
+				' Where the size prints with a comma decimal separator, the parts are joined back
+				' into the whole size: 8,25 stays 8.25, which is 6.6 at 120 DPI.
 				If (cntrl.Font.Size.ToString().Contains(",")) Then
 					fontsize = cntrl.Font.Size
 					fontsize = Split(fontsize, ",")
-					fontsize = fontsize(0)
-					cntrl.Font = New Font(cntrl.Font.Name, fontsize / Pellera_DpiX * 96)
+					fontsize = CSng(Join(fontsize, ","))
+					cntrl.Font = New Font(cntrl.Font.Name, fontsize / Pellera_DpiX * 96, cntrl.Font.Style)
 				Else
 					' Fonts shrink by 96 / DPI, e.g. 11 pt at 120 DPI becomes 8.8 pt. Only
 					' controls placed directly on the form are scaled.
-					cntrl.Font = New Font(cntrl.Font.Name, CSng(cntrl.Font.Size / Pellera_DpiX * 96))
+					cntrl.Font = New Font(cntrl.Font.Name, CSng(cntrl.Font.Size / Pellera_DpiX * 96), cntrl.Font.Style)
 				End If
 			Catch
 			End Try

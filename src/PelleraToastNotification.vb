@@ -106,15 +106,15 @@ Public Partial Class PelleraToastNotification : Inherits Form
 			
 			Dim Pellera_Value
 			Try
-				' With a comma decimal separator only the whole part is kept, so 11,25 becomes 11.
+				' With a comma decimal separator the parts are joined back, so 11,25 stays 11.25.
 				' Sizes scale by 96/DpiX, so 11.25 at 120 DPI gives 9.
 				If Pellera_Control.Font.Size.ToString.Contains(",") Then
 					Pellera_Value = Pellera_Control.Font.Size
 					Pellera_Value = split(Pellera_Value, ",")
-					Pellera_Value = Pellera_Value(0)
-					Pellera_Control.Font = new Drawing.Font(Pellera_Control.font.Name,(((Pellera_Value) / (Pellera_DpiX))*96))
+					Pellera_Value = CSng(Join(Pellera_Value, ","))
+					Pellera_Control.Font = new Drawing.Font(Pellera_Control.font.Name,(((Pellera_Value) / (Pellera_DpiX))*96), Pellera_Control.Font.Style)
 				Else
-					Pellera_Control.Font = new Drawing.Font(Pellera_Control.font.Name,(((Pellera_Control.Font.Size) / (Pellera_DpiX))*96))
+					Pellera_Control.Font = new Drawing.Font(Pellera_Control.font.Name,(((Pellera_Control.Font.Size) / (Pellera_DpiX))*96), Pellera_Control.Font.Style)
 				End If
 				
 			Catch
