@@ -53,6 +53,7 @@ Public Class ControlsTests
     <Fact>
     Public Sub PaletteTileImageShowsInPreviewAndToast()
         Dim m = Avvia()
+        ' A GIF loads back as an 8-bit palette image.
         Dim Gif = Path.Combine(Path.GetTempPath, "ValleDorTest.gif")
         Using b As New Bitmap(40, 30)
             Using g = Graphics.FromImage(b)
