@@ -96,17 +96,20 @@ Partial Public Class MainForm
         Dim indexFilesystem2 As Integer
 
 
-        Try
-            For indexFilesystem2 = 0 To files.Length - 1
-                If files(indexFilesystem2).ToString.Contains("- ValleDor") Then
-                    Try
-                        File.Delete(files(indexFilesystem2).FullName)
-                    Catch
-                    End Try
-                End If
-            Next
-        Catch
-        End Try
+        ' The user's Programs shortcuts, then the all-users ones, both with their subfolders.
+        For Each Elenco As FileInfo() In {files, files2}
+            Try
+                For indexFilesystem2 = 0 To Elenco.Length - 1
+                    If Elenco(indexFilesystem2).ToString.Contains("- ValleDor") Then
+                        Try
+                            File.Delete(Elenco(indexFilesystem2).FullName)
+                        Catch
+                        End Try
+                    End If
+                Next
+            Catch
+            End Try
+        Next
 
         Dim indexFilesystem3 As Integer
 
@@ -115,20 +118,6 @@ Partial Public Class MainForm
                 If ShortctfilesNeverUsed(indexFilesystem3).ToString.Contains("- ValleDor") Then
                     Try
                         File.Delete(SystemDrive + ":\ProgramData\Microsoft\Windows\Start Menu\" + ShortctfilesNeverUsed(indexFilesystem3).ToString)
-                    Catch
-                    End Try
-                End If
-            Next
-        Catch
-        End Try
-
-        Dim indexFilesystem4 As Integer
-
-        Try
-            For indexFilesystem4 = 0 To files2.Length - 1
-                If files2(indexFilesystem4).ToString.Contains("- ValleDor") Then
-                    Try
-                        File.Delete(files2(indexFilesystem4).FullName)
                     Catch
                     End Try
                 End If
