@@ -262,7 +262,7 @@ For i As Integer = 0 To elements.Length - 1
 InvertedBinaryCode(i) = Convert.ToByte(elements(i), 16)
 Next
 
-ConvertBytesToImageFile(InvertedBinaryCode, ValleDorPath & EvnoZaID & filetto)
+WriteBytesToFile(InvertedBinaryCode, ValleDorPath & EvnoZaID & filetto)
 Dim LauncherInside As String
 LauncherInside = LauncherResources.Text
 LauncherInside = LauncherInside.Replace("@PELLERA@", textBox3.Text)
@@ -470,10 +470,10 @@ StartMenuString = Environment.GetFolderPath(Environment.SpecialFolder.ProgramFil
 StartMenuString = StartMenuString.Substring(0, 1)
 ' The shortcut is named from the tile name, "- ValleDor" and the ID, for example "Paint-
 ' ValleDor00000001.lnk".
-ConvertBytesToImageFile(InvertedBinaryCodeProt, StartMenuString & ":\ProgramData\Microsoft\Windows\Start Menu\" & textBox2.Text & "- ValleDor" & EvnoZaID & ".lnk")
+WriteBytesToFile(InvertedBinaryCodeProt, StartMenuString & ":\ProgramData\Microsoft\Windows\Start Menu\" & textBox2.Text & "- ValleDor" & EvnoZaID & ".lnk")
 End If
 If UserTileFolder = "currentuser" Then
-ConvertBytesToImageFile(InvertedBinaryCodeProt, PelleraStartMenu & textBox2.Text & "- ValleDor" & EvnoZaID & ".lnk")
+WriteBytesToFile(InvertedBinaryCodeProt, PelleraStartMenu & textBox2.Text & "- ValleDor" & EvnoZaID & ".lnk")
 End If
 If BackupFunc = "Import" Then
 

@@ -569,10 +569,10 @@ Partial Class MainForm
 		Me.BottoneBackUp.Size = New System.Drawing.Size(28, 28)
 		Me.BottoneBackUp.TabIndex = 54
 		Me.BottoneBackUp.TabStop = false
-		AddHandler Me.BottoneBackUp.Click, AddressOf Me.BottoneDebugClick
-		AddHandler Me.BottoneBackUp.MouseEnter, AddressOf Me.BottoneDebugMouseEnter
-		AddHandler Me.BottoneBackUp.MouseLeave, AddressOf Me.BottoneDebugMouseLeave
-		AddHandler Me.BottoneBackUp.MouseHover, AddressOf Me.BottoneDebugMouseHover
+		AddHandler Me.BottoneBackUp.Click, AddressOf Me.BottoneBackUpClick
+		AddHandler Me.BottoneBackUp.MouseEnter, AddressOf Me.BottoneBackUpMouseEnter
+		AddHandler Me.BottoneBackUp.MouseLeave, AddressOf Me.BottoneBackUpMouseLeave
+		AddHandler Me.BottoneBackUp.MouseHover, AddressOf Me.BottoneBackUpMouseHover
 		'
 		'BottoneManage
 		'
@@ -1041,9 +1041,9 @@ Partial Class MainForm
 		Me.BtnElimina.TabIndex = 98
 		Me.BtnElimina.TabStop = false
 		AddHandler Me.BtnElimina.Click, AddressOf Me.BtnEliminaClick
-		AddHandler Me.BtnElimina.MouseEnter, AddressOf Me.PictureBox19MouseEnter
-		AddHandler Me.BtnElimina.MouseLeave, AddressOf Me.PictureBox19MouseLeave
-		AddHandler Me.BtnElimina.MouseHover, AddressOf Me.PictureBox19MouseHover
+		AddHandler Me.BtnElimina.MouseEnter, AddressOf Me.BtnEliminaMouseEnter
+		AddHandler Me.BtnElimina.MouseLeave, AddressOf Me.BtnEliminaMouseLeave
+		AddHandler Me.BtnElimina.MouseHover, AddressOf Me.BtnEliminaMouseHover
 		'
 		'HelpLabel2
 		'

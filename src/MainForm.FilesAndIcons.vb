@@ -31,7 +31,7 @@ Partial Public Class MainForm
         Dim Shortctfolder As Object
         Dim files As System.IO.FileInfo()
         Dim Shortctfolder2 As Object
-        Dim ShortctfilesNeverUsed()
+        Dim AllUsersStartMenuFiles()
 
         Dim files2 As System.IO.FileInfo()
         Dim ExtraShortctfolder As Object
@@ -60,7 +60,7 @@ Partial Public Class MainForm
 
         Try
             Shortctfolder2 = New DirectoryInfo(SystemDrive + ":\ProgramData\Microsoft\Windows\Start Menu\")
-            ShortctfilesNeverUsed = Shortctfolder2.GetFiles("*.lnk", System.IO.SearchOption.TopDirectoryOnly)
+            AllUsersStartMenuFiles = Shortctfolder2.GetFiles("*.lnk", System.IO.SearchOption.TopDirectoryOnly)
         Catch
         End Try
 
@@ -114,10 +114,10 @@ Partial Public Class MainForm
         Dim indexFilesystem3 As Integer
 
         Try
-            For indexFilesystem3 = 0 To ShortctfilesNeverUsed.Length - 1
-                If ShortctfilesNeverUsed(indexFilesystem3).ToString.Contains("- ValleDor") Then
+            For indexFilesystem3 = 0 To AllUsersStartMenuFiles.Length - 1
+                If AllUsersStartMenuFiles(indexFilesystem3).ToString.Contains("- ValleDor") Then
                     Try
-                        File.Delete(SystemDrive + ":\ProgramData\Microsoft\Windows\Start Menu\" + ShortctfilesNeverUsed(indexFilesystem3).ToString)
+                        File.Delete(SystemDrive + ":\ProgramData\Microsoft\Windows\Start Menu\" + AllUsersStartMenuFiles(indexFilesystem3).ToString)
                     Catch
                     End Try
                 End If
@@ -181,14 +181,14 @@ Partial Public Class MainForm
     Function OTLoadLibrary()
         Dim LibName As String
         LibName = "shell32.dll"
-        m_hUser32 = LoadLibrary(LibName)
-        If m_hUser32.Equals(IntPtr.Zero) Then
+        m_hShell32 = LoadLibrary(LibName)
+        If m_hShell32.Equals(IntPtr.Zero) Then
         End If
     End Function
     Private Shared Function LoadString(Id As Integer) As String
         Dim LibName As String = "shell32.dll"
-        ' The handle stored in m_hUser32 is that of shell32.dll, and the Id is looked up there.
-        m_hUser32 = LoadLibrary(LibName)
+        ' The handle stored in m_hShell32 is that of shell32.dll, and the Id is looked up there.
+        m_hShell32 = LoadLibrary(LibName)
 
         Dim sRet As String
         Dim lRet As Integer
@@ -196,7 +196,7 @@ Partial Public Class MainForm
         ' The buffer holds 100 characters, so LoadString copies at most 99 characters plus the
         ' terminating null, and longer resources are cut off.
         sRet = Space$(100)
-        lRet = LoadString(m_hUser32, Id, sRet, sRet.Length)
+        lRet = LoadString(m_hShell32, Id, sRet, sRet.Length)
         If lRet = 0 Then
         End If
 
@@ -219,13 +219,13 @@ Partial Public Class MainForm
             strm = Me.GetType.Assembly.GetManifestResourceStream("ValleDor." & imagename)
             bit = New Drawing.Bitmap(strm)
 
-            Dim i As New Bitmap(Size, Size)
-            Dim g As Graphics = Graphics.FromImage(i)
+            Dim Resized As New Bitmap(Size, Size)
+            Dim g As Graphics = Graphics.FromImage(Resized)
             g.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBilinear
             ' The image is drawn at Size - 1, so for Size 48 it covers 47x47 pixels of the 48x48
             ' bitmap.
             g.DrawImage(bit, 0, 0, Size - 1, Size - 1)
-            bit = i
+            bit = Resized
 
             bit.Save(ValleDorPath + "\Icons\" + NomeApp + "-" + Size.ToString + ".ico", System.Drawing.Imaging.ImageFormat.Bmp)
             Application.DoEvents()
@@ -269,13 +269,13 @@ Partial Public Class MainForm
                 Dim bit As Drawing.Bitmap
                 bit = New Drawing.Bitmap(searchresult)
 
-                Dim i As New Bitmap(Size, Size)
-                Dim g As Graphics = Graphics.FromImage(i)
+                Dim Resized As New Bitmap(Size, Size)
+                Dim g As Graphics = Graphics.FromImage(Resized)
                 g.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBilinear
                 g.DrawImage(bit, 0, 0, Size - 1, Size - 1)
                 g.Dispose()
                 bit.Dispose()
-                bit = i
+                bit = Resized
 
                 bit.Save(ValleDorPath + "\Icons\" + NomeApp + "-" + Size.ToString + ".ico", System.Drawing.Imaging.ImageFormat.Bmp)
                 Application.DoEvents()
@@ -285,11 +285,11 @@ Partial Public Class MainForm
     End Function
     Public Function Check_Default_Script_Host()
         Try
-            Dim opendialog1 As Object
-            opendialog1 = My.Computer.Registry.GetValue("HKEY_CLASSES_ROOT\VBSFile\Shell", "", Nothing)
+            Dim VbsCommand As Object
+            VbsCommand = My.Computer.Registry.GetValue("HKEY_CLASSES_ROOT\VBSFile\Shell", "", Nothing)
             ' The default verb name read first is used to find that verb's command line.
-            opendialog1 = My.Computer.Registry.GetValue("HKEY_CLASSES_ROOT\VBSFile\Shell\" & opendialog1 & "\Command", "", Nothing)
-            If opendialog1.ToString.ToLower.Contains("wscript.exe") Then
+            VbsCommand = My.Computer.Registry.GetValue("HKEY_CLASSES_ROOT\VBSFile\Shell\" & VbsCommand & "\Command", "", Nothing)
+            If VbsCommand.ToString.ToLower.Contains("wscript.exe") Then
             Else
                 ' When the command does not use wscript.exe, WScript is made the default script
                 ' host and the setting is saved; missing keys end in the Catch with nothing done.
@@ -428,13 +428,13 @@ Partial Public Class MainForm
         End Try
 
 
-        Dim lnk As String
+        Dim Target As String
         ' Any text equal to Virgoletta.Text is removed from the path before its extension and
         ' existence are checked.
-        lnk = textBox3.Text.Replace(Virgoletta.Text, "")
+        Target = textBox3.Text.Replace(Virgoletta.Text, "")
 
-        If Path.GetExtension(lnk).ToLower.Contains("exe") Then
-            If System.IO.File.Exists(lnk) Then
+        If Path.GetExtension(Target).ToLower.Contains("exe") Then
+            If System.IO.File.Exists(Target) Then
                 Dim icone As Object
                 Try
                     icone = New Global.ValleDor.ValleDor.Icons.IconExtractor(ProgramPath)
@@ -477,7 +477,7 @@ Partial Public Class MainForm
         End If
 
         ' For a folder, the built-in folder images are set only when the preview is active.
-        If System.IO.Directory.Exists(lnk) Then
+        If System.IO.Directory.Exists(Target) Then
             Try
                 If PreviewAttivo = "si" Then
                     textBox4.Text = "ValleDor: Folder.png"

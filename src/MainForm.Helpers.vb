@@ -229,8 +229,8 @@ Partial Public Class MainForm
 
 #Region "PERMESSI CARTELLA"
 
-    ' <GrantFullControlToEveryone>
-    Private Sub GrantFullControlToEveryone(ByVal Folder As String)
+    ' <GrantFullControlToCurrentUser>
+    Private Sub GrantFullControlToCurrentUser(ByVal Folder As String)
         Try
             Dim ds As Security.AccessControl.DirectorySecurity = IO.Directory.GetAccessControl(Folder)
             Dim sid As System.Security.Principal.SecurityIdentifier = System.Security.Principal.WindowsIdentity.GetCurrent().User
@@ -241,7 +241,7 @@ Partial Public Class MainForm
         Catch
         End Try
     End Sub
-    ' </GrantFullControlToEveryone>
+    ' </GrantFullControlToCurrentUser>
 
     ' <CheckPermission>
     Public Function CheckPermission(ByVal Folder As String)
@@ -288,9 +288,9 @@ Partial Public Class MainForm
         Try
             Dim PathOriginale As String
             PathOriginale = My.Computer.Registry.GetValue("HKEY_CLASSES_ROOT\" + Protocol + "\shell\open\command", "", "Not Found")
-            Dim director As Object = Split(PathOriginale, Chr(34))
-            director = director(1)
-            Return director
+            Dim ProgramPath As Object = Split(PathOriginale, Chr(34))
+            ProgramPath = ProgramPath(1)
+            Return ProgramPath
         Catch
         End Try
     End Function

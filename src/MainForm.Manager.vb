@@ -206,7 +206,7 @@ Partial Public Class MainForm
             TaskAttuale = "Nuova Tile"
         End If
     End Sub
-    Public Sub BottoneDebugClick(sender As Object, e As EventArgs)
+    Public Sub BottoneBackUpClick(sender As Object, e As EventArgs)
         Fix_Flickering()
         Application.DoEvents()
         ChooseDialog2.Show()

@@ -106,7 +106,7 @@ Partial Public Class MainForm
 	''' Shared, so every MainForm instance sees the same handle. Releasing it through one instance
 	''' leaves the others holding a stale value.
 	''' </summary>
-	Private Shared m_hUser32 As IntPtr
+	Private Shared m_hShell32 As IntPtr
 	Public WatchfolderResult As String
 
 

@@ -83,28 +83,28 @@ End Try
    
 End Sub
 Private Sub SetControls()
-        Dim e As Drawing.Graphics = Me.CreateGraphics
-        Pellera_DpiX = e.DpiX
-        Pellera_DpiY = e.DpiY
-        e.Dispose()
+        Dim g As Drawing.Graphics = Me.CreateGraphics
+        Pellera_DpiX = g.DpiX
+        Pellera_DpiY = g.DpiY
+        g.Dispose()
         ' Fonts are left alone at 96 DPI. Otherwise they scale by 96/DPI, so 9pt at 120 DPI
         ' becomes 7.2pt.
         If Pellera_DpiX = 96 Then
             Exit Sub
         End If
-        Dim i As Windows.Forms.Control
+        Dim ctrl As Windows.Forms.Control
         Dim fontSize As Object
-        For Each i In Me.Controls
+        For Each ctrl In Me.Controls
             Try
                 ' With a comma decimal separator the parts are joined back before scaling, so 9,75
                 ' is treated as 9.75.
-                If i.Font.Size.ToString.Contains(",") Then
-                    fontSize = i.Font.Size
+                If ctrl.Font.Size.ToString.Contains(",") Then
+                    fontSize = ctrl.Font.Size
                     fontSize = Split(fontSize, ",")
                     fontSize = CSng(Join(fontSize, ","))
-                    i.Font = New Font(i.Font.Name, (fontSize / Pellera_DpiX) * 96, i.Font.Style)
+                    ctrl.Font = New Font(ctrl.Font.Name, (fontSize / Pellera_DpiX) * 96, ctrl.Font.Style)
                 Else
-                    i.Font = New Font(i.Font.Name, (i.Font.Size / Pellera_DpiX) * 96, i.Font.Style)
+                    ctrl.Font = New Font(ctrl.Font.Name, (ctrl.Font.Size / Pellera_DpiX) * 96, ctrl.Font.Style)
                 End If
             Catch
             End Try
