@@ -96,15 +96,15 @@ Public Class BackUpDialog
         End If
         Dim C2 As Control
         For Each C2 In Me.Controls
-            Dim ob
+            Dim FontSize
             Try
                 ' Where the decimal separator is a comma, the parts are joined back into the whole
                 ' size. For example 8,25 stays 8.25, which is 6.6pt at 120 DPI.
                 If C2.Font.Size.ToString.Contains(",") Then 'in that case i get the size in  7.8 format ( ex: Arial,7.5 instwad of 7.5)
-                    ob = C2.Font.Size
-                    ob = Split(ob, ",")
-                    ob = CSng(Join(ob, ","))
-                    C2.Font = New Font(C2.Font.Name, ((ob / Pellera_DpiX) * 96), C2.Font.Style)
+                    FontSize = C2.Font.Size
+                    FontSize = Split(FontSize, ",")
+                    FontSize = CSng(Join(FontSize, ","))
+                    C2.Font = New Font(C2.Font.Name, ((FontSize / Pellera_DpiX) * 96), C2.Font.Style)
                 Else
                     C2.Font = New Font(C2.Font.Name, ((C2.Font.Size / Pellera_DpiX) * 96), C2.Font.Style)
                 End If
@@ -160,7 +160,7 @@ Public Class BackUpDialog
                 ' Each entry is split on ".._ValleDor.._". Field 0 is the name, 1 the path, 2 the
                 ' arguments and 3 the folder id; the XML also reads fields 4 to 12. An entry with
                 ' fewer fields throws, and the Catch skips it.
-                Dim xy As Object = Split(MainForm.TileListTemp.Items(TempNum).ToString, ".._ValleDor.._")
+                Dim Pieces As Object = Split(MainForm.TileListTemp.Items(TempNum).ToString, ".._ValleDor.._")
                 ' TileList is indexed with TempNum from TileListTemp, so both lists must hold the
                 ' same tiles in the same order.
                 Dim AllUsersEnabled As Object = Split(MainForm.TileList.Items(TempNum).ToString, ".._ValleDor.._")
@@ -170,32 +170,32 @@ Public Class BackUpDialog
                     AllUsersEnabled = "No"
                 End If
                 Dim CT As String = "<ValleDor>" & vbCrLf
-                CT = CT & "     <Tile Name>" & xy(0) & "</Tile Name>" & vbCrLf
-                CT = CT & "     <Show Tile Name>" & xy(6) & "</Show Tile Name>" & vbCrLf
-                CT = CT & "     <Program Path>" & xy(1) & "</Program Path>" & vbCrLf
-                CT = CT & "     <Program Arguments>" & xy(2) & "</Program Arguments>" & vbCrLf
-                CT = CT & "     <Tile Square Image>" & xy(0) & "-ValleDor-" & xy(3) & ".png</Tile Square Image>" & vbCrLf
-                CT = CT & "     <Tile Small Image>" & xy(0) & "-ValleDor-Small-" & xy(3) & ".png</Tile Small Image>" & vbCrLf
-                CT = CT & "     <Tile Color>" & xy(4) & "</Tile Color>" & vbCrLf
-                CT = CT & "     <Tile Text Color>" & xy(10) & "</Tile Text Color>" & vbCrLf
-                CT = CT & "     <Run as administrator>" & xy(5) & "</Run as administrator>" & vbCrLf
-                CT = CT & "     <Single Instance>" & xy(7) & "</Single Instance>" & vbCrLf
-                CT = CT & "     <Back to Start>" & xy(11) & "</Back to Start>" & vbCrLf
-                CT = CT & "     <Hide program>" & xy(12) & "</Hide program>" & vbCrLf
+                CT = CT & "     <Tile Name>" & Pieces(0) & "</Tile Name>" & vbCrLf
+                CT = CT & "     <Show Tile Name>" & Pieces(6) & "</Show Tile Name>" & vbCrLf
+                CT = CT & "     <Program Path>" & Pieces(1) & "</Program Path>" & vbCrLf
+                CT = CT & "     <Program Arguments>" & Pieces(2) & "</Program Arguments>" & vbCrLf
+                CT = CT & "     <Tile Square Image>" & Pieces(0) & "-ValleDor-" & Pieces(3) & ".png</Tile Square Image>" & vbCrLf
+                CT = CT & "     <Tile Small Image>" & Pieces(0) & "-ValleDor-Small-" & Pieces(3) & ".png</Tile Small Image>" & vbCrLf
+                CT = CT & "     <Tile Color>" & Pieces(4) & "</Tile Color>" & vbCrLf
+                CT = CT & "     <Tile Text Color>" & Pieces(10) & "</Tile Text Color>" & vbCrLf
+                CT = CT & "     <Run as administrator>" & Pieces(5) & "</Run as administrator>" & vbCrLf
+                CT = CT & "     <Single Instance>" & Pieces(7) & "</Single Instance>" & vbCrLf
+                CT = CT & "     <Back to Start>" & Pieces(11) & "</Back to Start>" & vbCrLf
+                CT = CT & "     <Hide program>" & Pieces(12) & "</Hide program>" & vbCrLf
                 CT = CT & "     <All Users>" & AllUsersEnabled & "</All Users>" & vbCrLf
                 CT = CT & "</ValleDor>"
                 Try
                     ' File.Copy does not overwrite, so an existing image is left as is and the
                     ' error is ignored.
-                    File.Copy(MainForm.ValleDorPath & xy(3) & "\images\00000000000000000000000000000000000.png", FolderPath & "Tile Images\" & xy(0) & "-ValleDor-" & xy(3) & ".png")
+                    File.Copy(MainForm.ValleDorPath & Pieces(3) & "\images\00000000000000000000000000000000000.png", FolderPath & "Tile Images\" & Pieces(0) & "-ValleDor-" & Pieces(3) & ".png")
                 Catch
                 End Try
                 Try
-                    File.Copy(MainForm.ValleDorPath & xy(3) & "\images\EvnoZa00000000000000000.png", FolderPath & "Tile Images\" & xy(0) & "-ValleDor-Small-" & xy(3) & ".png")
+                    File.Copy(MainForm.ValleDorPath & Pieces(3) & "\images\EvnoZa00000000000000000.png", FolderPath & "Tile Images\" & Pieces(0) & "-ValleDor-Small-" & Pieces(3) & ".png")
                 Catch
                 End Try
                 ' Passing False overwrites any existing XML, and Encoding.Unicode writes UTF-16.
-                Dim writer As New System.IO.StreamWriter(FolderPath & xy(0) & "-ValleDor-" & xy(3) & ".xml", False, System.Text.Encoding.Unicode)
+                Dim writer As New System.IO.StreamWriter(FolderPath & Pieces(0) & "-ValleDor-" & Pieces(3) & ".xml", False, System.Text.Encoding.Unicode)
                 writer.Write(CT)
                 writer.Close()
                 Application.DoEvents()

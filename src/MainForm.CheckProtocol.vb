@@ -20,11 +20,11 @@ Partial Public Class MainForm
                 ' Only the first %NAME% pair is expanded. "%WINDIR%\a.exe" splits into "",
                 ' "WINDIR" and "\a.exe". An unset variable returns Nothing, which equals "" here,
                 ' so the text is left as typed.
-                Dim EX1 = Split(textBox3.Text, "%")
-                Dim EX5 As String = System.Environment.GetEnvironmentVariable(EX1(1))
-                If EX5 = "" Then
+                Dim Pieces = Split(textBox3.Text, "%")
+                Dim VariableValue As String = System.Environment.GetEnvironmentVariable(Pieces(1))
+                If VariableValue = "" Then
                 Else
-                    textBox3.Text = textBox3.Text.Replace("%" & EX1(1) & "%", EX5)
+                    textBox3.Text = textBox3.Text.Replace("%" & Pieces(1) & "%", VariableValue)
                 End If
             Catch
             End Try
@@ -33,11 +33,11 @@ Partial Public Class MainForm
         If textBox6.Text.Contains("%") Then
 
             Try
-                Dim EX1 = Split(textBox6.Text, "%")
-                Dim EX5 As String = System.Environment.GetEnvironmentVariable(EX1(1))
-                If EX5 = "" Then
+                Dim Pieces = Split(textBox6.Text, "%")
+                Dim VariableValue As String = System.Environment.GetEnvironmentVariable(Pieces(1))
+                If VariableValue = "" Then
                 Else
-                    textBox6.Text = textBox6.Text.Replace("%" & EX1(1) & "%", EX5)
+                    textBox6.Text = textBox6.Text.Replace("%" & Pieces(1) & "%", VariableValue)
                 End If
             Catch
             End Try

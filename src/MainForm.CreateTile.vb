@@ -223,23 +223,23 @@ Nome = StringToHex(Nome).Replace("-", "-00-")
 EvnoZaCode = EvnoZaCode.Replace(NomeStandard, Nome)
 EvnoZaCode = EvnoZaCode.Replace(NomePrincipaleStandard, Nome)
 End If
-Dim SecondCode As String
-SecondCode = label9.Text.Replace("#", "")
-Dim TertCode As String
-TertCode = ""
+Dim TileColor As String
+TileColor = label9.Text.Replace("#", "")
+Dim TileColorBytes As String
+TileColorBytes = ""
 ' label9 must hold at least six characters once '#' is removed, or Substring throws. "#1E90FF"
 ' gives "1E-90-FF" after the fixed prefix.
-TertCode = SecondCode.Substring(0, 2) & "-" & SecondCode.Substring(2, 2) & "-" & SecondCode.Substring(4, 2)
-TertCode = "00-00-00-00-00-11-00-00-00-04-00-00-00-00-13-00-00-00-" & TertCode
-EvnoZaCode = EvnoZaCode.Replace(ColoreTileHex, TertCode)
-Dim SecondCode2 As String
-SecondCode2 = label14.Text.Replace("#", "")
-Dim TertCode2 As String
-TertCode2 = ""
+TileColorBytes = TileColor.Substring(0, 2) & "-" & TileColor.Substring(2, 2) & "-" & TileColor.Substring(4, 2)
+TileColorBytes = "00-00-00-00-00-11-00-00-00-04-00-00-00-00-13-00-00-00-" & TileColorBytes
+EvnoZaCode = EvnoZaCode.Replace(ColoreTileHex, TileColorBytes)
+Dim TextColor As String
+TextColor = label14.Text.Replace("#", "")
+Dim TextColorBytes As String
+TextColorBytes = ""
 ' This is the same split as the tile colour, taken from label14 and given a shorter fixed prefix.
-TertCode2 = SecondCode2.Substring(0, 2) & "-" & SecondCode2.Substring(2, 2) & "-" & SecondCode2.Substring(4, 2)
-TertCode2 = "00-00-00-11-00-00-00-05-00-00-00-00-13-00-00-00-" & TertCode2
-EvnoZaCode = EvnoZaCode.Replace(ColoreTileTextHex, TertCode2)
+TextColorBytes = TextColor.Substring(0, 2) & "-" & TextColor.Substring(2, 2) & "-" & TextColor.Substring(4, 2)
+TextColorBytes = "00-00-00-11-00-00-00-05-00-00-00-00-13-00-00-00-" & TextColorBytes
+EvnoZaCode = EvnoZaCode.Replace(ColoreTileTextHex, TextColorBytes)
 InvertedID = StringToHex(EvnoZaID).Replace("-", "-00-")
 ' IDStandard takes the ID bytes as they are, and IDStandardHex takes the zero-interleaved form.
 EvnoZaCode = EvnoZaCode.Replace(IDStandard, StringToHex(EvnoZaID))
@@ -287,14 +287,14 @@ If checkBox3.Checked = True Then
 LauncherInside = LauncherInside.Replace("#@#Single Instance1#@#", SingleInstance1.Text)
 LauncherInside = LauncherInside.Replace("#@#Single Instance2#@#", SingleInstance2.Text)
 LauncherInside = LauncherInside.Replace("#@#Single Instance3#@#", SingleInstance3.Text)
-Dim ShortByeName1 As Integer
+Dim FileNameStart As Integer
 ' Takes the file name after the last backslash: "C:\Apps\tool.exe" gives "tool.exe". With no
 ' backslash, -1 + 1 = 0 keeps the whole text.
-ShortByeName1 = textBox3.Text.LastIndexOfAny("\")
-ShortByeName1 = ShortByeName1 + 1
-Dim ShortByeName As String
-ShortByeName = textBox3.Text.Substring(ShortByeName1, Len(textBox3.Text) - ShortByeName1)
-LauncherInside = LauncherInside.Replace("@OBLYEXE@", ShortByeName)
+FileNameStart = textBox3.Text.LastIndexOfAny("\")
+FileNameStart = FileNameStart + 1
+Dim ProgramFileName As String
+ProgramFileName = textBox3.Text.Substring(FileNameStart, Len(textBox3.Text) - FileNameStart)
+LauncherInside = LauncherInside.Replace("@OBLYEXE@", ProgramFileName)
 LauncherInside = LauncherInside.Replace("@OBLYSINGLEINSTANCE@", ValleDorPath & "PelleraSingleInstance.exe")
 ' Takes the base name without extension, "tool" in the example above.
 LauncherInside = LauncherInside.Replace("@ARGSSINGLEINSTANCE@", System.IO.Path.GetFileNameWithoutExtension(textBox3.Text))
@@ -349,10 +349,10 @@ End Try
 
 Try
 Dim BigIcon As FileInfo = New FileInfo(textBox4.Text)
-Dim ghhm As Long = BigIcon.Length
+Dim FileSize As Long = BigIcon.Length
 ' Files of 204800 bytes and more are stretched to 120 by 120 pixels without keeping the
 ' aspect ratio.
-If ghhm >= 204800 Then
+If FileSize >= 204800 Then
 Dim bmp As New Bitmap(textBox4.Text)
 Dim newW As Integer = 120
 Dim newH As Integer = 120

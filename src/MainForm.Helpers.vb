@@ -266,14 +266,14 @@ Partial Public Class MainForm
     Public Function RichiediPermessi()
         Dim MeStringa As String = Reflection.Assembly.GetExecutingAssembly.GetModules()(0).FullyQualifiedName
         Try
-            Dim Gp1 As New Process
-            Gp1.StartInfo.FileName = MeStringa
-            Gp1.StartInfo.Arguments = "/Permission"
-            Gp1.StartInfo.Verb = "runas"
-            Gp1.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
-            Gp1.Start()
-            Gp1.WaitForExit()
-            Gp1.Close()
+            Dim PermissionRun As New Process
+            PermissionRun.StartInfo.FileName = MeStringa
+            PermissionRun.StartInfo.Arguments = "/Permission"
+            PermissionRun.StartInfo.Verb = "runas"
+            PermissionRun.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
+            PermissionRun.Start()
+            PermissionRun.WaitForExit()
+            PermissionRun.Close()
         Catch
         End Try
     End Function

@@ -31,21 +31,21 @@ End Sub
 
 Private Sub ResizeImageWithAspect(ByVal fileName As String, ByVal outputFileName As String, ByVal adapt as integer)
 
-    Dim VP as single
-    Dim heigth As Integer = adapt
+    Dim aspect as single
+    Dim height As Integer = adapt
     Dim width As Integer = adapt
     Dim img As Image = Image.FromFile(fileName)
     ' The shorter side becomes adapt and the longer side keeps the ratio. With 120, a 240x160
     ' image becomes 180x120, and pictureBox1 (CenterImage) crops it around the centre.
-    VP = CSng(img.Height) / CSng(img.Width)
+    aspect = CSng(img.Height) / CSng(img.Width)
     If img.Height > img.Width Then
-  heigth = CInt(Math.Truncate(width*VP))
+  height = CInt(Math.Truncate(width*aspect))
     Else
-    width=CInt(Math.Truncate (heigth/ vp))
+    width=CInt(Math.Truncate (height/ aspect))
     End If
-    Dim bmp As New Bitmap(width, heigth)
+    Dim bmp As New Bitmap(width, height)
     Dim g As Graphics = Graphics.FromImage(bmp)
-    g.DrawImage(img, 0, 0, width, heigth)
+    g.DrawImage(img, 0, 0, width, height)
     g.Dispose()
     img.Dispose()
     Me.pictureBox1.Image = DirectCast(bmp, Image)

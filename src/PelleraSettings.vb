@@ -28,14 +28,14 @@ Public Class PelleraSettings
         End If
         Dim C2 As Control
         For Each C2 In Me.Controls
-            Dim ob
+            Dim FontSize
             Try
                 ' Where the decimal separator is a comma, the parts are joined back into the whole size.
                 If C2.Font.Size.ToString.Contains(",") Then
-                    ob = C2.Font.Size
-                    ob = Split(ob, ",")
-                    ob = CSng(Join(ob, ","))
-                    C2.Font = New Font(C2.Font.Name, ((ob / Pellera_DpiX) * 96), C2.Font.Style)
+                    FontSize = C2.Font.Size
+                    FontSize = Split(FontSize, ",")
+                    FontSize = CSng(Join(FontSize, ","))
+                    C2.Font = New Font(C2.Font.Name, ((FontSize / Pellera_DpiX) * 96), C2.Font.Style)
                 Else
                     C2.Font = New Font(C2.Font.Name, ((C2.Font.Size / Pellera_DpiX) * 96), C2.Font.Style)
                 End If

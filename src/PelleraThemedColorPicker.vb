@@ -172,12 +172,12 @@ Public Partial Class PelleraThemedColorPicker
 			blue = Split(blue(1), "]")
 			blue = blue(0)
 			Dim stream As Stream = Me.GetType().Assembly.GetManifestResourceStream("ValleDor.PelleraCpGrad.png")
-			Dim bitmap__1 As New Bitmap(stream)
+			Dim Gradient As New Bitmap(stream)
 			' PictureBox2Click replaces the shade square's image with a flattened snapshot, so the
 			' gradient overlay is reloaded here to let the new hue in BackColor show through it
 			' again.
 			Dim oldImage As Image = pictureBox2.Image
-			pictureBox2.Image = bitmap__1
+			pictureBox2.Image = Gradient
 			If oldImage IsNot Nothing Then oldImage.Dispose()
 			pictureBox2.BackColor = ColorTranslator.FromHtml(ConvertRGBToHTMLColor(red, green, blue))
 		Catch
@@ -201,9 +201,9 @@ Public Partial Class PelleraThemedColorPicker
 				blue = Split(blue(1), "]")
 				blue = blue(0)
 				Dim stream As Stream = Me.GetType().Assembly.GetManifestResourceStream("ValleDor.PelleraCpGrad.png")
-				Dim bitmap__1 As New Bitmap(stream)
+				Dim Gradient As New Bitmap(stream)
 				Dim oldImage As Image = pictureBox2.Image
-				pictureBox2.Image = bitmap__1
+				pictureBox2.Image = Gradient
 				If oldImage IsNot Nothing Then oldImage.Dispose()
 				pictureBox2.BackColor = ColorTranslator.FromHtml(ConvertRGBToHTMLColor(red, green, blue))
 			Catch
@@ -214,12 +214,12 @@ Public Partial Class PelleraThemedColorPicker
 	End Sub
 	Sub PictureBox2Click(ByVal sender As Object, ByVal e As MouseEventArgs)
 		Try
-			Dim bitmap__1 As New Bitmap(pictureBox2.Width, pictureBox2.Height)
+			Dim Snapshot As New Bitmap(pictureBox2.Width, pictureBox2.Height)
 			' DrawToBitmap captures the hue BackColor and the overlay together, so GetPixel reads
 			' the blended shade the user sees rather than the overlay pixel alone.
-			pictureBox2.DrawToBitmap(bitmap__1, pictureBox2.ClientRectangle)
+			pictureBox2.DrawToBitmap(Snapshot, pictureBox2.ClientRectangle)
 			Dim oldImage As Image = pictureBox2.Image
-			pictureBox2.Image = bitmap__1
+			pictureBox2.Image = Snapshot
 			If oldImage IsNot Nothing Then oldImage.Dispose()
 			Dim source As Bitmap = pictureBox2.Image
 			Dim color As Color = source.GetPixel(e.X, e.Y)
@@ -244,10 +244,10 @@ Public Partial Class PelleraThemedColorPicker
 	Sub PictureBox2MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
 		If e.Button = MouseButtons.Left Then
 			Try
-				Dim bitmap__1 As New Bitmap(pictureBox2.Width, pictureBox2.Height)
-				pictureBox2.DrawToBitmap(bitmap__1, pictureBox2.ClientRectangle)
+				Dim Snapshot As New Bitmap(pictureBox2.Width, pictureBox2.Height)
+				pictureBox2.DrawToBitmap(Snapshot, pictureBox2.ClientRectangle)
 				Dim oldImage As Image = pictureBox2.Image
-				pictureBox2.Image = bitmap__1
+				pictureBox2.Image = Snapshot
 				If oldImage IsNot Nothing Then oldImage.Dispose()
 				Dim source As Bitmap = pictureBox2.Image
 				Dim color As Color = source.GetPixel(e.X, e.Y)
