@@ -129,7 +129,7 @@ Public Class BackUpDialog
                 ExportTiles()
             End If
             If MainForm.BackupFunc = "Remove" Then
-                RemoveTIles()
+                RemoveTiles()
             End If
         End If
     End Sub
@@ -210,7 +210,7 @@ Public Class BackUpDialog
         button1.Enabled = True
     End Function
 
-    Function RemoveTIles()
+    Function RemoveTiles()
         Try
             ' There are three steps: started, files removed, and Default Programs page opened.
             progressBar1.Maximum = 3

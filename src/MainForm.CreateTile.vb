@@ -502,7 +502,7 @@ Return
 End If
 If TaskAttuale = "Nuova Tile" And ResizeAnim = "UnFold" Then
 PelleraToast("The Tile has been created")
-NuovaTIleClean
+NuovaTileClean
 End If
 If TaskAttuale = "Nuova Tile" And ResizeAnim = "Fold" Then
 Try
@@ -514,7 +514,7 @@ End Try
 panel1.Visible = True
 ManageTileList
 PelleraToast("The Tile has been created")
-NuovaTIleClean
+NuovaTileClean
 Application.DoEvents
 Try
 watchfolder.EnableRaisingEvents = True
@@ -541,7 +541,7 @@ End Try
 panel1.Visible = True
 ManageTileList
 PelleraToast("The Tile has been saved")
-NuovaTIleClean
+NuovaTileClean
 Application.DoEvents
 Try
 watchfolder.EnableRaisingEvents = True
@@ -560,7 +560,7 @@ End Try
 panel1.Visible = True
 ManageTileList
 PelleraToast("The Shortcut has been converted")
-NuovaTIleClean
+NuovaTileClean
 Application.DoEvents
 Try
 watchfolder.EnableRaisingEvents = True
@@ -586,7 +586,7 @@ End Try
 panel1.Visible = True
 ManageTileList
 PelleraToast("The Shortcut has been converted")
-NuovaTIleClean
+NuovaTileClean
 Application.DoEvents
 Try
 watchfolder.EnableRaisingEvents = True

@@ -298,7 +298,7 @@ Partial Public Class MainForm
         Catch
         End Try
     End Function
-    Public Function AutoRefresManager() As Boolean
+    Public Function AutoRefreshManager() As Boolean
         Try
             Dim SystemDrive As String
             SystemDrive = System.Environment.GetFolderPath(System.Environment.SpecialFolder.ProgramFiles)
@@ -397,7 +397,7 @@ Partial Public Class MainForm
                 WatchfolderResult = "ok"
                 panel1.Visible = True
                 Application.DoEvents()
-                NuovaTIleClean()
+                NuovaTileClean()
                 ManageTileList()
             End If
         Catch

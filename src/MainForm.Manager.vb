@@ -160,7 +160,7 @@ Partial Public Class MainForm
                 RefreshExplorer()
                 ManageTileList()
                 PelleraToast("The Tile has been deleted")
-                NuovaTIleClean()
+                NuovaTileClean()
                 Application.DoEvents()
                 Try
                     watchfolder.EnableRaisingEvents = True

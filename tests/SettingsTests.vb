@@ -68,7 +68,7 @@ Public Class SettingsTests
         Dim m = Avvia()
         m.BottoneSettingsClick(Nothing, EventArgs.Empty)
         Dim s As Global.ValleDor.PelleraSettings = Predefinito("PelleraSettings")
-        ' Yes to "Are you sure", then OK to "files removed"; RemoveTIles runs on the fade.
+        ' Yes to "Are you sure", then OK to "files removed"; RemoveTiles runs on the fade.
         Rispondi(DialogResult.Yes, Sub()
                                        s.button1.PerformClick()
                                        Attendi(2000)
