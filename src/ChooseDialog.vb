@@ -51,7 +51,7 @@ Partial Public Class ChooseDialog
                             Objt.Font = New System.Drawing.Font(Objt.Font.Name, ((Font_Size / Pellera_DpiX) * 96), Objt.Font.Style)
                           
 			Else
-                              Objt.Font = New System.Drawing.Font(Objt.Font.Name, CSng(((CSng(Objt.Font.Size) / Pellera_DpiX) * 96)), Objt.Font.Style)
+                              Objt.Font = New System.Drawing.Font(Objt.Font.Name, ((Objt.Font.Size / Pellera_DpiX) * 96), Objt.Font.Style)
                           
 			End If
 		Catch

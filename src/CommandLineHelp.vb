@@ -28,12 +28,12 @@ Public Partial Class CommandLineHelp
 				' A comma decimal part is joined back, so 10,5 scales as 10.5.
 				If ctrl.Font.Size.ToString.Contains(",") Then
 					FontSize = ctrl.Font.Size
-					FontSize = Split(CType(FontSize, String), ",")
+					FontSize = Split(FontSize, ",")
 					FontSize = CSng(Join(FontSize, ","))
 					' 12 pt at 144 DPI becomes 8, in the same style.
-					ctrl.Font = New System.Drawing.Font(ctrl.Font.Name, CType((FontSize / Me.Pellera_DpiX) * 96, Single), ctrl.Font.Style)
+					ctrl.Font = New System.Drawing.Font(ctrl.Font.Name, (FontSize / Me.Pellera_DpiX) * 96, ctrl.Font.Style)
 				Else
-					ctrl.Font = New System.Drawing.Font(ctrl.Font.Name, CType((ctrl.Font.Size / Me.Pellera_DpiX) * 96, Single), ctrl.Font.Style)
+					ctrl.Font = New System.Drawing.Font(ctrl.Font.Name, (ctrl.Font.Size / Me.Pellera_DpiX) * 96, ctrl.Font.Style)
 				End If
 			Catch
 			End Try

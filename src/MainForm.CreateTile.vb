@@ -251,8 +251,6 @@ EvnoZaCode = EvnoZaCode.Replace(PosizioneStandard, StringToHex(ValleDorPath))
 EvnoZaCode = EvnoZaCode.Replace(PosizioneStandardHex, Posizione)
 IO.Directory.CreateDirectory(ValleDorPath & EvnoZaID)
 IO.Directory.CreateDirectory(ValleDorPath & EvnoZaID & "\images")
-Dim filetto As String
-filetto = "\resources.pri"
 Dim elements() As String
 elements = textBox1.Text.Split("-"c)
 Dim InvertedBinaryCode() As Byte
@@ -262,7 +260,7 @@ For i As Integer = 0 To elements.Length - 1
 InvertedBinaryCode(i) = Convert.ToByte(elements(i), 16)
 Next
 
-WriteBytesToFile(InvertedBinaryCode, ValleDorPath & EvnoZaID & filetto)
+WriteBytesToFile(InvertedBinaryCode, ValleDorPath & EvnoZaID & "\resources.pri")
 Dim LauncherInside As String
 LauncherInside = LauncherResources.Text
 LauncherInside = LauncherInside.Replace("@PELLERA@", textBox3.Text)

@@ -453,7 +453,7 @@ Partial Public Class MainForm
                     ' The associated icon stays as the preview unless a frame at least 48 pixels
                     ' wide is found; the loop keeps going, so the last such frame in the list is
                     ' the one shown.
-                    If larghezzaicona.ToString >= 48 Then
+                    If larghezzaicona >= 48 Then
 
                         Try
                             Dim bm As New Bitmap(estrai(index).ToBitmap)

@@ -39,17 +39,12 @@ Partial Public Class MainForm
 
     ' <CreateTaskBarAppClick >
     Public Sub CreateTaskBarAppClick(sender As System.Object, e As System.EventArgs)
-        Dim DeskFol
         Dim Contents
         If WindowsAppList.SelectedItem <> "" Then
             Try
-                Dim CreationTime
                 CreaRisorse()
                 Dim ArrayComponents As Object = Split(WindowsAppListTemp.Items.Item(WindowsAppList.SelectedIndex).ToString, ".._ValleDor.._")
                 Dim objShell = CreateObject("WScript.Shell")
-                objShell = CreateObject("WScript.Shell")
-                DeskFol = objShell.SpecialFolders("Desktop")
-                CreationTime = Path.GetTempPath
                 Dim link = objShell.CreateShortcut(System.IO.Path.GetTempPath & "\" & ArrayComponents(0).replace(Chr(13) & Chr(10), "") & " (ValleDor).lnk")
                 If ArrayComponents(2).contains(":") Then
                     link.TargetPath = objShell.ExpandEnvironmentStrings(ValleDorPath & "\ValleDor App Launcher.exe")
@@ -76,8 +71,6 @@ Partial Public Class MainForm
                     End If
                 Next
 
-                objShell = CreateObject("WScript.Shell")
-                DeskFol = objShell.SpecialFolders("Desktop")
                 link = objShell.CreateShortcut(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\Microsoft\Internet Explorer\Quick Launch\User Pinned\TaskBar" & "\" & ArrayComponents(0).replace(Chr(13) & Chr(10), "") & " (ValleDor).lnk")
                 If ArrayComponents(2).contains(":") Then
                     link.TargetPath = objShell.ExpandEnvironmentStrings(ValleDorPath & "\WinAppsDefault.vbs")

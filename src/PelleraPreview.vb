@@ -48,7 +48,7 @@ Private Sub ResizeImageWithAspect(ByVal fileName As String, ByVal outputFileName
     g.DrawImage(img, 0, 0, width, height)
     g.Dispose()
     img.Dispose()
-    Me.pictureBox1.Image = DirectCast(bmp, Image)
+    Me.pictureBox1.Image = bmp
 
 End Sub
 

@@ -25,19 +25,19 @@ Public Partial Class PelleraThemedColorPicker
 		Try
 			Dim sHexBlue As String
 			Dim sHexGreen As String
-			Dim sHexRed As String = Integer.Parse(iRedColor).ToString("X")
+			Dim sHexRed As String = iRedColor.ToString("X")
 			If sHexRed.Length < 2 Then
  
 				sHexRed = "0" & sHexRed
  
 			End If
-			sHexGreen = Integer.Parse(iGreenColor).ToString("X")
+			sHexGreen = iGreenColor.ToString("X")
 			If sHexGreen.Length < 2 Then
  
 				sHexGreen = "0" & sHexGreen
  
 			End If
-			sHexBlue = Integer.Parse(iBlueColor).ToString("X")
+			sHexBlue = iBlueColor.ToString("X")
 			If sHexBlue.Length < 2 Then
  
 				sHexBlue = "0" & sHexBlue
@@ -90,7 +90,7 @@ Public Partial Class PelleraThemedColorPicker
 				Else
 					' Fonts shrink by 96 / DPI, e.g. 11 pt at 120 DPI becomes 8.8 pt. Only
 					' controls placed directly on the form are scaled.
-					cntrl.Font = New Font(cntrl.Font.Name, CSng(cntrl.Font.Size / Pellera_DpiX * 96), cntrl.Font.Style)
+					cntrl.Font = New Font(cntrl.Font.Name, cntrl.Font.Size / Pellera_DpiX * 96, cntrl.Font.Style)
 				End If
 			Catch
 			End Try
@@ -113,7 +113,7 @@ Public Partial Class PelleraThemedColorPicker
 				textBox1.Text = red
 				textBox2.Text = green
 				textBox3.Text = blue
-				textBox4.Text = ConvertRGBToHTMLColor(red, green, blue).ToString().Replace("#", "")
+				textBox4.Text = ConvertRGBToHTMLColor(red, green, blue).Replace("#", "")
 				textBox1.BackColor = ColorTranslator.FromHtml("#222222")
 				textBox2.BackColor = ColorTranslator.FromHtml("#222222")
 				textBox3.BackColor = ColorTranslator.FromHtml("#222222")
@@ -140,7 +140,7 @@ Public Partial Class PelleraThemedColorPicker
 				textBox1.Text = red
 				textBox2.Text = green
 				textBox3.Text = blue
-				textBox4.Text = ConvertRGBToHTMLColor(red, green, blue).ToString().Replace("#", "")
+				textBox4.Text = ConvertRGBToHTMLColor(red, green, blue).Replace("#", "")
 				textBox1.BackColor = ColorTranslator.FromHtml("#222222")
 				textBox2.BackColor = ColorTranslator.FromHtml("#222222")
 				textBox3.BackColor = ColorTranslator.FromHtml("#222222")
@@ -236,7 +236,7 @@ Public Partial Class PelleraThemedColorPicker
 			blue = Split(blue(1), "]")
 			blue = blue(0)
 			textBox3.Text = blue
-			textBox4.Text = ConvertRGBToHTMLColor(red, green, blue).ToString().Replace("#", "")
+			textBox4.Text = ConvertRGBToHTMLColor(red, green, blue).Replace("#", "")
 			pictureBox4.BackColor = ColorTranslator.FromHtml(ConvertRGBToHTMLColor(red, green, blue))
 		Catch
 		End Try
@@ -264,7 +264,7 @@ Public Partial Class PelleraThemedColorPicker
 				blue = Split(blue(1), "]")
 				blue = blue(0)
 				textBox3.Text = blue
-				textBox4.Text = ConvertRGBToHTMLColor(red, green, blue).ToString().Replace("#", "")
+				textBox4.Text = ConvertRGBToHTMLColor(red, green, blue).Replace("#", "")
 				pictureBox4.BackColor = ColorTranslator.FromHtml(ConvertRGBToHTMLColor(red, green, blue))
 			Catch
 			End Try
@@ -312,7 +312,7 @@ Public Partial Class PelleraThemedColorPicker
 			textBox3.Text = blue
 			pictureBox4.BackColor = ColorTranslator.FromHtml(ConvertRGBToHTMLColor(textBox1.Text, green, blue))
 			pictureBox2.BackColor = ColorTranslator.FromHtml(ConvertRGBToHTMLColor(textBox1.Text, green, blue))
-			textBox4.Text = ConvertRGBToHTMLColor(textBox1.Text, green, blue).ToString().Replace("#", "")
+			textBox4.Text = ConvertRGBToHTMLColor(textBox1.Text, green, blue).Replace("#", "")
 		Catch
 		End Try
 	End Sub
@@ -350,7 +350,7 @@ Public Partial Class PelleraThemedColorPicker
 			textBox3.Text = blue
 			pictureBox4.BackColor = ColorTranslator.FromHtml(ConvertRGBToHTMLColor(red, textBox2.Text, blue))
 			pictureBox2.BackColor = ColorTranslator.FromHtml(ConvertRGBToHTMLColor(red, textBox2.Text, blue))
-			textBox4.Text = ConvertRGBToHTMLColor(red, textBox2.Text, blue).ToString().Replace("#", "")
+			textBox4.Text = ConvertRGBToHTMLColor(red, textBox2.Text, blue).Replace("#", "")
 		Catch
 		End Try
 	End Sub
@@ -388,7 +388,7 @@ Public Partial Class PelleraThemedColorPicker
 			textBox2.Text = green
 			pictureBox4.BackColor = ColorTranslator.FromHtml(ConvertRGBToHTMLColor(red, green, textBox3.Text))
 			pictureBox2.BackColor = ColorTranslator.FromHtml(ConvertRGBToHTMLColor(red, green, textBox3.Text))
-			textBox4.Text = ConvertRGBToHTMLColor(red, green, textBox3.Text).ToString().Replace("#", "")
+			textBox4.Text = ConvertRGBToHTMLColor(red, green, textBox3.Text).Replace("#", "")
 		Catch
 		End Try
 	End Sub
@@ -428,7 +428,7 @@ Public Partial Class PelleraThemedColorPicker
 				textBox3.Text = blue
 				pictureBox4.BackColor = ColorTranslator.FromHtml(ConvertRGBToHTMLColor(red, green, blue))
 				pictureBox2.BackColor = ColorTranslator.FromHtml(ConvertRGBToHTMLColor(red, green, blue))
-				textBox4.Text = ConvertRGBToHTMLColor(red, green, blue).ToString().Replace("#", "")
+				textBox4.Text = ConvertRGBToHTMLColor(red, green, blue).Replace("#", "")
 			Catch
 			End Try
 		End If

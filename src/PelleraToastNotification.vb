@@ -40,13 +40,13 @@ Public Partial Class PelleraToastNotification : Inherits Form
 		width = 90
 		height = 90
 		bm2 = New Bitmap(width, height)
-		g = Graphics.FromImage(DirectCast(bm2, Image))
+		g = Graphics.FromImage(bm2)
 		g.InterpolationMode = InterpolationMode.HighQualityBicubic
 		g.DrawImage(bm, New Rectangle(0, 0, width, height), New Rectangle(0, 0, bm.Width, bm.Height), GraphicsUnit.Pixel)
 		g.Dispose()
 		bm.Dispose()
 		
-		pictureBox1.Image = CType(bm2,Image)
+		pictureBox1.Image = bm2
 	End Sub
 	
 	Public Sub FadeTick(sender As Object, e As EventArgs)
@@ -169,12 +169,12 @@ Public Partial Class PelleraToastNotification : Inherits Form
 				width = 90
 				height = 90
 				bm2 = New Bitmap(width, height)
-				g = Graphics.FromImage(DirectCast(bm2, Image))
+				g = Graphics.FromImage(bm2)
 				g.InterpolationMode = InterpolationMode.HighQualityBicubic
 				g.DrawImage(bm, New Rectangle(0, 0, width, height), New Rectangle(0, 0, bm.Width, bm.Height), GraphicsUnit.Pixel)
 				g.Dispose()
 				bm.Dispose()
-				pictureBox1.Image = CType(bm2,Image)
+				pictureBox1.Image = bm2
 				
 			Else
 				ResizeImageWithAspect(MainForm.textBox4.Text,"",120)
