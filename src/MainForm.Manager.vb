@@ -180,7 +180,7 @@ Partial Public Class MainForm
         If ShortcutList.SelectedIndex > -1 Then
             Dim Pezzi As Object = Split(ShortcutListTemp.Items.Item(ShortcutList.SelectedIndex).ToString, ".._ValleDor.._")
             ' textBox2's MaxLength does not cut text set from code.
-            textBox2.Text = Microsoft.VisualBasic.Left(Pezzi(0), 20)
+            textBox2.Text = Microsoft.VisualBasic.Left(Pezzi(0), textBox2.MaxLength)
             textBox3.Text = Pezzi(1)
             textBox6.Text = Pezzi(2)
             TaskAttuale = "Convert to Tile"

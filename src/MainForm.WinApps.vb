@@ -39,7 +39,7 @@ Partial Public Class MainForm
     Public Sub WindowsAppListSelectedIndexChanged(sender As System.Object, e As System.EventArgs)
         If WindowsAppList.SelectedIndex <> -1 Then
             Dim ArrayComponents As Object = Split(WindowsAppListTemp.Items.Item(WindowsAppList.SelectedIndex).ToString, ".._ValleDor.._")
-            textBox2.Text = Microsoft.VisualBasic.Left(ArrayComponents(0), 20)
+            textBox2.Text = Microsoft.VisualBasic.Left(ArrayComponents(0), textBox2.MaxLength)
             textBox3.Text = ValleDorPath & "ValleDor App Launcher.exe"
             textBox6.Text = ArrayComponents(2)
             textBox4.Text = ArrayComponents(1)
