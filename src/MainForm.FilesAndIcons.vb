@@ -48,7 +48,6 @@ Partial Public Class MainForm
         Dim RegKey As RegistryKey
 
         Dim CurUsrProfile As String
-        Dim CurUserName As String
 
         ' Each scan has its own Try, so a missing folder leaves its array Nothing, and the loop
         ' over it fails inside its own Try without stopping the rest.
@@ -154,7 +153,6 @@ Partial Public Class MainForm
             Dim tSubKey As RegistryKey = RegKey.OpenSubKey(SubKeyName)
             Try
                 CurUsrProfile = DirectCast(tSubKey.GetValue("ProfileImagePath"), String)
-                CurUserName = Path.GetFileNameWithoutExtension(CurUsrProfile)
 
                 Try
                     Directory.Delete(CurUsrProfile + "\AppData\Local\Microsoft\Windows\Application Shortcuts\ValleDor", True)
